@@ -35,7 +35,7 @@ Partial Public Class frmRKnot
             THToolTip.SetToolTip(RKnotImage, MessageRessource.GetString("ToolTipImage" + RKnotImage.Tag.ToString))
             RKnotImage.Tag = (RKnotImage.Tag + 1) Mod 20
             Information.RKnotImage = CType(RKnotImage.Tag, Byte)
-            SerialSauve()
+            Licence.SerialSauve()
         Catch ErrEx As Exception
             GestionErreur(ErrEx)
         End Try
@@ -96,7 +96,7 @@ Partial Public Class frmRKnot
                 CType(LongueurCroisement.DropDownItems(4), ToolStripMenuItem).Checked = True
                 CType(EpaisseurCroisement.DropDownItems(4), ToolStripMenuItem).Checked = True
             End If
-            LongTrait = Information.LongCroise : LongTrait *= ZTC.Zoom : SerialSauve() : RedessineLeNoeud(0)
+            LongTrait = Information.LongCroise : LongTrait *= ZTC.Zoom : Licence.SerialSauve() : RedessineLeNoeud(0)
         Catch ErrEx As Exception
             GestionErreur(ErrEx)
         End Try

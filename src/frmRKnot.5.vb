@@ -343,7 +343,7 @@ Partial Public Class frmRKnot
             End If
             .MaxLength = 1 '---- Permet de saisir qu'un seul caractère
             .Multiline = True
-            .Font = New System.Drawing.Font(Information.FontLstResultat, Information.Taille1, Information.Style1)
+            .Font = New System.Drawing.Font(Information.FontLstResultat, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))
             .ForeColor = Color.Red
             .TextAlign = HorizontalAlignment.Center
             .TabStop = False

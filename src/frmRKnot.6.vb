@@ -381,14 +381,14 @@ Partial Public Class frmRKnot
 
             Case 1 ' Resultats
 
-                Font.Font = New Font(Information.FonttxtResultat.Trim, Information.Taille3, Information.Style3)
+                Font.Font = New Font(Information.FonttxtResultat.Trim, Information.Taille3, CType(Information.Style3, System.Drawing.FontStyle))
 
             Case 2 ' RNot Craphics
 
-                Font.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, Information.Style1)
+                Font.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))
 
             Case 3 ' Edition 
-                Font.Font = New Font(Information.FonttxtEdition.Trim, Information.Taille2, Information.Style2)
+                Font.Font = New Font(Information.FonttxtEdition.Trim, Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
         End Select
 
         Try
@@ -439,7 +439,7 @@ Partial Public Class frmRKnot
     Private Sub TailleFontToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TailleFontToolStripMenuItem.Click
 
         ' One font, starting from the list's saved font, is applied to all three views.
-        Dim Font As New System.Windows.Forms.FontDialog With {.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, Information.Style1)}
+        Dim Font As New System.Windows.Forms.FontDialog With {.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))}
 
         Try
             If Font.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -26,7 +26,7 @@ Partial Public Class frmRKnotBuilderPostIt
       txtTitre.Text = (ZTC.NomRKnot & ControlChars.NewLine & ZTC.NomDesNoeuds(ZTC.TypeKnot) & ControlChars.NewLine & frmRKnot.lstResultat.Columns.Item(2).Text)
     End If
 
-    txtPostit.Font = New System.Drawing.Font(Information.FonttxtEdition.Trim(), Information.Taille2, Information.Style2)
+    txtPostit.Font = New System.Drawing.Font(Information.FonttxtEdition.Trim(), Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
 
     ' Sizes below 10, or exactly 20, match no case and keep the designer size.
     Select Case Information.Taille2
