@@ -1,0 +1,94 @@
+Imports RKnot_Builder.My
+
+''' <summary>
+''' Les fenêtres secondaires s'ouvrent depuis la fenêtre principale, avec leurs ressources :
+''' textes en français, contrôles visibles dans leur conteneur, sans chevauchement.
+''' </summary>
+Public Class WindowsTests
+
+    ' Premier défaut de disposition trouvé ("" si aucun) : contrôle visible hors de son conteneur,
+    ' chevauchant un voisin, ou contrôle de texte sans texte.
+    Private Shared Function Defaut(ByVal Conteneur As Control) As String
+        Dim Visibles = Conteneur.Controls.Cast(Of Control)().Where(Function(c) c.Visible).ToList()
+        For Each c In Visibles
+            If Not Conteneur.ClientRectangle.Contains(c.Bounds) Then Return c.Name & " sort de " & Conteneur.Name
+            If (TypeOf c Is Label OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is GroupBox) AndAlso c.Text.Trim = "" _
+                AndAlso Not (TypeOf c Is Button AndAlso CType(c, Button).BackgroundImage IsNot Nothing) Then Return c.Name & " sans texte"
+            For Each v In Visibles
+                If v IsNot c AndAlso v.Bounds.IntersectsWith(c.Bounds) Then Return c.Name & " chevauche " & v.Name
+            Next
+            Dim d = Defaut(c)
+            If d <> "" Then Return d
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub ConfigurationOpensFromItsMenu()
+        Dim f = Fenetres.Principale()
+        Dim Vue As frmRKnotConfiguration = Nothing, Constat As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Vue = Application.OpenForms.OfType(Of frmRKnotConfiguration)().FirstOrDefault()
+                               If Vue Is Nothing OrElse Not Vue.Visible Then Exit Sub
+                               t.Stop()
+                               Constat = Vue.Text & "|" & Vue.radLang1.Text & "|" & Vue.OK_Button.Text & "|" & Defaut(Vue)
+                               Vue.Cancel_Button.PerformClick()
+                           End Sub
+        t.Start()
+        f.ConfigurationToolStripMenuItem.PerformClick()
+        t.Dispose()
+        Assert.Equal("Configuration|Français|OK|", Constat)
+    End Sub
+
+    <Fact>
+    Public Sub LicenceFormOpensFromItsMenu()
+        Dim f = Fenetres.Principale()
+        f.DemandeToolStripMenuItem.PerformClick()
+        Dim Vue = MyProject.Forms.frmRKnotBuilderLicence
+        Fenetres.Attendre(Function() Vue.Visible)
+        Try
+            Assert.True(Vue.Visible)
+            Assert.Equal("Licence RKnot Builder", Vue.Text)
+            Assert.Equal("Nom :", Vue.lblNom.Text)
+            Assert.Equal("", Defaut(Vue))
+        Finally
+            Vue.Cancel.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutBoxShowsTheAssemblyInformation()
+        Dim f = Fenetres.Principale()
+        f.AProposDeRKnotBuilderToolStripMenuItem.PerformClick()
+        Dim Vue = MyProject.Forms.frmRKnotBuilderAPropos
+        Fenetres.Attendre(Function() Vue.Visible)
+        Try
+            Dim Info = MyProject.Application.Info
+            Assert.Equal(Info.ProductName, Vue.LabelProductName.Text)
+            Assert.Equal("Version " & Info.Version.ToString, Vue.LabelVersion.Text)
+            Assert.Equal(Info.Copyright, Vue.LabelCopyright.Text)
+            Assert.Equal(Info.CompanyName, Vue.LabelCompanyName.Text)
+            Assert.Equal("", Defaut(Vue))
+        Finally
+            Vue.OKButton.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PostItOpensFromTheDrawingToolbar()
+        Dim f = Fenetres.Principale()
+        f.btnPostIt.PerformClick()
+        Dim Vue = MyProject.Forms.frmRKnotBuilderPostIt
+        Fenetres.Attendre(Function() Vue.Visible)
+        Try
+            Assert.True(Vue.Visible)
+            Assert.NotNull(Vue.BackgroundImage)
+            Assert.NotNull(Vue.btnEffacer.BackgroundImage)
+        Finally
+            Vue.btnEffacer.PerformClick()
+        End Try
+        Assert.Equal(0, ZTC.PostIt)
+    End Sub
+
+End Class
