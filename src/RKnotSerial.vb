@@ -45,11 +45,16 @@ Public Class RKnotSerial
 
     Public Sub SerialSauve()
         Dim NumFic As Integer
+        Dim Copie As ValueType = Information
+        ' Mono écrit une chaîne vide en octets nuls, que Trim ne retire pas : elle part en blanc
+        For Each Champ As Reflection.FieldInfo In GetType(Config).GetFields()
+            If Champ.FieldType Is GetType(String) AndAlso String.IsNullOrEmpty(Champ.GetValue(Copie)) Then Champ.SetValue(Copie, " ")
+        Next
         SyncLock GetType(RKnotSerial)
             NumFic = FreeFile()
             FileOpen(NumFic, IO.Path.Combine(My.Application.Info.DirectoryPath, "RKnotBuilder.cfg"), OpenMode.Random, OpenAccess.Write, OpenShare.Shared, Len(Information))
             Try
-                FilePut(NumFic, Information, 1)
+                FilePut(NumFic, Copie, 1)
             Finally
                 FileClose(NumFic)
             End Try

@@ -2,7 +2,8 @@
 ''' Contrôle des paramètres et de la licence, appelé depuis les threads de frmRKnot.
 ''' La valeur de contrôle (8 chiffres hexadécimaux) couvre les champs protégés : identité de la
 ''' licence et noms des quatre polices. Elle est prise sur les champs coupés à leur longueur
-''' d'enregistrement, pour rester la même une fois l'enregistrement relu.
+''' d'enregistrement et codés comme le fait l'écriture (page 1252), pour rester la même une fois
+''' l'enregistrement relu.
 ''' </summary>
 Public Class RKnotThread
 
@@ -63,7 +64,7 @@ Public Class RKnotThread
         Dim Texte As String = Trim(Left(C.LicenceNom, 32)) & vbNullChar & Trim(Left(C.LicencePrenom, 32)) & vbNullChar & Trim(Left(C.LicenceEmail, 64)) & vbNullChar & _
             Trim(Left(C.FontLstResultat, 32)) & vbNullChar & Trim(Left(C.FonttxtEdition, 32)) & vbNullChar & Trim(Left(C.FonttxtResultat, 32)) & vbNullChar & Trim(Left(C.FontlstRowCol, 32))
         Using Md5 As Security.Cryptography.MD5 = Security.Cryptography.MD5.Create()
-            Return BitConverter.ToString(Md5.ComputeHash(Text.Encoding.UTF8.GetBytes(Texte)), 0, 4).Replace("-", "")
+            Return BitConverter.ToString(Md5.ComputeHash(Text.Encoding.GetEncoding(1252).GetBytes(Texte)), 0, 4).Replace("-", "")
         End Using
     End Function
 
