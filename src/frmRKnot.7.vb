@@ -84,12 +84,6 @@ Partial Public Class frmRKnot
             End If
         End If
 
-        If ZTC.C > 0 Then
-            txtCodeC.Text = ZTC.C.ToString
-        Else
-            txtCodeC.Text = ""
-        End If
-
         If index = 0 Then
 
             tabRKnot.TabPages(2).Text = ZTC.NomRKnot
@@ -109,6 +103,11 @@ Partial Public Class frmRKnot
                 'Boucle sur la valeur de C plus grande a trouver
             Loop While ZTC.C = 0
             ZTC.NbFreeRun = (C - 1) * 2
+            If ZTC.C > 0 Then
+                txtCodeC.Text = ZTC.C.ToString
+            Else
+                txtCodeC.Text = ""
+            End If
             CalculTrame()
 
             CalculTHK(index)
