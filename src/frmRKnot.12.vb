@@ -114,10 +114,10 @@ Partial Public Class frmRKnot
         CalculUO(TmpStr, i, Erreur)
     End Sub
 
-    ' Type 3 : il faut 2B lignes et 0 ou 1 dans chaque case de croisement, sinon Erreur = 1.
+    ' Type 3 : il faut 2B lignes et 0 ou 1 dans chaque case de croisement, sinon Erreur = 1
+    ' (CalculTrame laisse 2 dans les cases des lignes ou jetons absents).
     Public Sub CalculDesUoNiRowNiCol(ByRef TmpStr() As String, ByRef i As Int32, ByRef Erreur As Int32)
         Dim x, y As Integer
-        If CodeHP1 Is Nothing OrElse CodeHP1.Length < ZTC.Bight * 2 Then Erreur = 1
         For y = 0 To ZTC.Bight * 2 - 1
             For x = 1 To ZTC.Lead - 1
                 If (x + y) Mod 2 = 0 AndAlso ZTC.TrameNiLR(y, x) = 2 Then Erreur = 1
