@@ -177,7 +177,7 @@ Partial Public Class frmRKnot
     End Sub
 
     Private Sub txtBight_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBight.KeyPress
-        Dim Control As String = ""
+        Dim Control As String = "0123456789" & vbBack & vbCr
         If InStr(Control, CStr(e.KeyChar)) > 0 Then
             If e.KeyChar = Chr(Keys.Enter) Then
                 If (Not txtBight.Text = "" And ZTR.Reponse) Or (Val(txtBight.Text) > 26 And ZTR.Reponse = 0) Then
@@ -213,7 +213,7 @@ Partial Public Class frmRKnot
     End Sub
 
     Private Sub txtLead_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLead.KeyPress
-        Dim Control As String = "" : Warning.Clear()
+        Dim Control As String = "0123456789" & vbBack & vbCr : Warning.Clear()
         If InStr(Control, CStr(e.KeyChar)) > 0 Then
             If e.KeyChar = Chr(Keys.Enter) Then
                 If (ZTC.Lead > 1 And ZTR.Reponse) Or (ZTC.Lead > 19 And ZTR.Reponse = 0) Then
@@ -253,7 +253,7 @@ Partial Public Class frmRKnot
     End Sub
 
     Private Sub txtCodeHP1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodeHP1.KeyPress
-        Dim Control As String = ""
+        Dim Control As String = "01" & vbBack & vbCr
         If ZTC.TypeKnot > 0 Then
             If InStr(Control, CStr(e.KeyChar)) > 0 Then
                 If e.KeyChar = Chr(Keys.Enter) Then
