@@ -80,6 +80,7 @@ Partial Public Class frmRKnot
 
         RKnotSauvegarde.InitialDirectory = Information.RepertoireTravail.Trim
         RKnotSauvegarde.Filter = "RKnot Builder|*.Rkb"
+        RKnotSauvegarde.FileName = ""
         If RKnotSauvegarde.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         ' SauvegardeAuto écrit SauvMatrice dans NomFichierSauv ; les deux sont rendus ensuite à la
