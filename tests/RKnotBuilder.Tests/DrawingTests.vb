@@ -54,7 +54,7 @@ Public Class DrawingTests
         Assert.True(f.txtBight.Focused)
         Taper(f.txtBight, "2-7" & vbCr)
         Assert.Equal("27", f.txtBight.Text)
-        Assert.Equal(20, f.lstResultat.Items.Count \ 2 * 0 + ZTC.TrameLR.Length)
+        Assert.Equal(20, ZTC.TrameLR.Length)
         f.radRKnot2.PerformClick()
         Taper(f.txtCodeHP1, "1a02")
         Assert.Equal("10", f.txtCodeHP1.Text)
