@@ -49,6 +49,7 @@ Public Class DrawingTests
     Public Sub Saisie_LesZonesNePrennentQueLeursTouches()
         Dim f = Principale()
         f.NouveauToolStripButton.PerformClick()
+        f.radRKnot1.PerformClick()
         Taper(f.txtLead, "2x0" & vbCr)
         Assert.Equal("20", f.txtLead.Text)
         Assert.True(f.txtBight.Focused)
