@@ -30,12 +30,14 @@ Partial Public Class frmRKnot
             .PDFSetFont(cPDF.PDFFontNme.FONT_ARIAL, 16, cPDF.PDFFontStl.FONT_BOLD)
             .PDFTextOut(ZTC.NomRKnot & " - " & ZTC.NomDesNoeuds(ZTC.TypeKnot), 50, 130)
             .PDFSetFont(cPDF.PDFFontNme.FONT_ARIAL, 12, cPDF.PDFFontStl.FONT_NORMAL)
-            .PDFTextOut(lblLead.Text & " " & ZTC.Lead & "     " & lblBight.Text & " " & ZTC.Bight & "     PGCD " & FonctionC.Pgcd(ZTC.Lead, ZTC.Bight), 50, 160)
-            .PDFTextOut(lstResultat.Columns(2).Text, 50, 180)
+            .PDFTextOut(lblLead.Text & " " & ZTC.Lead, 50, 160)
+            .PDFTextOut(lblBight.Text & " " & ZTC.Bight, 50, 178)
+            .PDFTextOut(Label4.Text & " " & FonctionC.Pgcd(ZTC.Lead, ZTC.Bight), 50, 196)
+            .PDFTextOut(lstResultat.Columns(2).Text, 50, 214)
             ' la miniature, centrée, à l'échelle de la place restante
             With RKnotImage.Image
-                Echelle = Math.Min((wsPdf.PDFPageWidth - 100) / .Width, (wsPdf.PDFPageHeight - 250) / .Height)
-                wsPdf.PDFImage(RKnotImage.Image, (wsPdf.PDFPageWidth - .Width * Echelle) / 2, 200, .Width * Echelle, .Height * Echelle, Nothing)
+                Echelle = Math.Min((wsPdf.PDFPageWidth - 100) / .Width, (wsPdf.PDFPageHeight - 280) / .Height)
+                wsPdf.PDFImage(RKnotImage.Image, (wsPdf.PDFPageWidth - .Width * Echelle) / 2, 235, .Width * Echelle, .Height * Echelle, Nothing)
             End With
             SautPagePdf(wsPdf, My.Application.Info.Copyright, PosY, PosX1, PosX2, PosX3)
             For Each Itm As ListViewItem In lstResultat.Items
