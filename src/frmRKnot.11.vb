@@ -81,7 +81,7 @@ Partial Public Class frmRKnot
 
     ' Affichage des erreurs de tous les Catch de frmRKnot.
     Public Sub GestionErreur(ByVal ex As Exception)
-        MsgBox(ex.Message, MsgBoxStyle.Exclamation, MessageRessource.GetString("Message10"))
+        MsgBox(ex.Message, MsgBoxStyle.Exclamation, MessageRessource.GetString("Message16"))
     End Sub
 
 #End Region

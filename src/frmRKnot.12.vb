@@ -129,13 +129,12 @@ Partial Public Class frmRKnot
     ' En-tête des deux textes : noeud et type, lead et bight, séquences, pins et DP libres.
     Public Sub Entete(ByVal Periodique As String, ByVal Complementaire As String, ByRef TmpStr() As String, ByRef i As Int32)
         Dim Ligne As String
-        For Each Ligne In New String() {ZTC.NomRKnot & " - " & ZTC.NomDesNoeuds(ZTC.TypeKnot), _
-                MessageRessource.GetString("Message2") & " : " & ZTC.Lead.ToString & "    " & MessageRessource.GetString("Message3") & " : " & ZTC.Bight.ToString, _
-                MessageRessource.GetString("Message4") & " : " & Periodique, _
-                MessageRessource.GetString("Message5") & " : " & Complementaire, _
-                MessageRessource.GetString("Message6") & " : " & txtPins.Text, _
-                MessageRessource.GetString("Message7") & " : " & txtPins1.Text, _
-                MessageRessource.GetString("Message8") & " : " & ZTC.NbFreeRun.ToString, ""}
+        Dim M As System.Resources.ResourceManager = MessageRessource
+        For Each Ligne In New String() {M.GetString("Message2") & " : " & ZTC.NomRKnot & "    " & M.GetString("Message3") & " : " & ZTC.NomDesNoeuds(ZTC.TypeKnot), _
+                M.GetString("Message4") & " : " & ZTC.Lead.ToString & "    " & M.GetString("Message5") & " : " & ZTC.Bight.ToString, _
+                M.GetString("Message6") & " : " & Periodique, M.GetString("Message7") & " : " & Complementaire, _
+                M.GetString("Message8") & " : " & txtPins.Text, M.GetString("Message9") & " : " & txtPins1.Text, _
+                M.GetString("Message10") & " : " & ZTC.NbFreeRun.ToString, ""}
             ReDim Preserve TmpStr(i + 1)
             TmpStr(i) = Ligne : TmpStr(i + 1) = Ligne
             i += 2
@@ -147,7 +146,7 @@ Partial Public Class frmRKnot
     Public Sub CalculUxOy(ByRef TmpStr() As String, ByRef i As Int32)
         Dim k, j, m, n As Integer
         Dim Lettres, Texte As String
-        Dim Pin As String = MessageRessource.GetString("Message9")
+        Dim Pin As String = MessageRessource.GetString("Message11")
         For k = 1 To ZTC.Bight * 2
             ReDim Preserve TmpStr(i + 1)
             For j = 0 To 1
