@@ -7,13 +7,12 @@ Imports RKnot_Builder.My
 Public Class WindowsTests
 
     ' Premier défaut de disposition trouvé ("" si aucun) : contrôle visible hors de son conteneur,
-    ' chevauchant un voisin, ou contrôle de texte sans texte.
+    ' chevauchant un voisin, ou étiquette ou bouton sans texte.
     Private Shared Function Defaut(ByVal Conteneur As Control) As String
         Dim Visibles = Conteneur.Controls.Cast(Of Control)().Where(Function(c) c.Visible).ToList()
         For Each c In Visibles
             If Not Conteneur.ClientRectangle.Contains(c.Bounds) Then Return c.Name & " sort de " & Conteneur.Name
-            If (TypeOf c Is Label OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is GroupBox) AndAlso c.Text.Trim = "" _
-                AndAlso Not (TypeOf c Is Button AndAlso CType(c, Button).BackgroundImage IsNot Nothing) Then Return c.Name & " sans texte"
+            If (TypeOf c Is Label OrElse TypeOf c Is ButtonBase) AndAlso c.Text.Trim = "" Then Return c.Name & " sans texte"
             For Each v In Visibles
                 If v IsNot c AndAlso v.Bounds.IntersectsWith(c.Bounds) Then Return c.Name & " chevauche " & v.Name
             Next
