@@ -52,7 +52,9 @@ Public Class WindowsTests
             Assert.Equal("Nom :", Vue.lblNom.Text)
             Assert.Equal("", Defaut(Vue))
         Finally
-            Vue.Cancel.PerformClick()
+            ' Close (Annuler) ferait valider sous Mono tous les champs vides, qui se renvoient le
+            ' focus (Select dans Validating) jusqu'au débordement de pile : la fenêtre est détruite.
+            Vue.Dispose()
         End Try
     End Sub
 
