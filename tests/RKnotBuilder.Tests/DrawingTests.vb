@@ -40,6 +40,7 @@ Public Class DrawingTests
     End Sub
 
     Private Function Dessin(ByVal f As frmRKnot) As Bitmap
+        f.tabRKnot.SelectTab(0)
         f.tabRKnot.SelectTab(5)
         Attendre(Function() False, 200)
         Return CType(f.PictureBox.Image, Bitmap)
@@ -64,16 +65,16 @@ Public Class DrawingTests
     <Fact>
     Public Sub Cadre_LaZoneCopieeContientLeCadreEtLeQuadrillageSeBascule()
         Dim f = Principale()
-        f.K60.PerformClick() ' 17 Lead x 4 Bight, type 0
+        f.K61.PerformClick() ' 15 Lead x 8 Bight, type 1
         Dim Image = Dessin(f)
         Dim Zone As New Rectangle(ZTC.x1, ZTC.y1, ZTC.x2, ZTC.y2)
         Assert.True(New Rectangle(Point.Empty, Image.Size).Contains(Zone))
-        ' Rangée à mi-hauteur du cadre : bords rouges en x = 2 et x = 2 + 17 × 24.
+        ' Rangée à mi-hauteur du cadre : bords rouges en x = 2 et x = 2 + 15 × 24.
         Dim Milieu As Integer = ZTC.y1 + ZTC.y2 \ 2
         Dim Rouges = Enumerable.Range(0, Image.Width).Where(Function(x) Image.GetPixel(x, Milieu).ToArgb = Color.Red.ToArgb).ToList()
         Assert.InRange(Rouges.First, 1, 3)
-        Assert.InRange(Rouges.Last, 409, 411)
-        Assert.InRange(ZTC.x2, 411 + 20, 411 + 60)
+        Assert.InRange(Rouges.Last, 361, 363)
+        Assert.InRange(ZTC.x2, 363 + 20, 363 + 60)
         Dim Haut = Enumerable.Range(0, Image.Height).First(Function(y) Image.GetPixel(200, y).ToArgb = Color.Red.ToArgb)
         Assert.InRange(Haut, ZTC.y1 + 1, ZTC.y1 + 20)
         Assert.Contains(Enumerable.Range(Haut, Image.Height - Haut), Function(y) Image.GetPixel(200, y).ToArgb = -404443)
