@@ -111,7 +111,8 @@ Public Class DrawingTests
         f.radRKnot2.PerformClick()
         f.txtLead.Text = "20" : f.txtBight.Text = "27" : f.txtCodeHP1.Text = "1100110011001100110"
         f.btnRKnot.PerformClick()
-        Dim Pins = ZTC.Pins.ToArray()
+        Dim Lecture = f.txtResultat.Text
+        Assert.NotEqual("", Lecture)
         RepondreDialogue(Fichier)
         f.EnregistrerToolStripMenuItem.PerformClick()
         Assert.Equal("20 27 1" & vbCrLf & "1100110011001100110", IO.File.ReadAllText(Fichier))
@@ -120,7 +121,7 @@ Public Class DrawingTests
         RepondreDialogue(Fichier)
         f.OuvrirToolStripMenuItem.PerformClick()
         Assert.Equal({"20", "27", "1"}, {f.txtLead.Text, f.txtBight.Text, ZTC.TypeKnot.ToString})
-        Assert.Equal(Pins, ZTC.Pins)
+        Assert.Equal(Lecture, f.txtResultat.Text)
         IO.File.Delete(Fichier)
     End Sub
 
