@@ -249,7 +249,7 @@ Partial Public Class frmRKnot
         If ZTC.Lead = 0 Then txtLead.Select() : Exit Sub
         If ZTC.Bight = 0 Then txtBight.Select() : Exit Sub
         Initialisation(txtLead.Text, txtBight.Text)
-        If ZTC.TypeKnot = 0 Then btnTH_Click(sender, e) : txtBight.Select()
+        If ZTC.TypeKnot = 0 And txtCodeHP1.Visible Then btnTH_Click(sender, e) : txtBight.Select()
     End Sub
 
     Private Sub txtCodeHP1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodeHP1.KeyPress

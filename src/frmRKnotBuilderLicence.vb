@@ -62,12 +62,12 @@ Public Class frmRKnotBuilderLicence
             GestionThread.Verif(1, Information.Ctrl)
             Licence.SerialSauve()
         End If
-        Me.Close()
+        Me.Dispose()
         ZTR.DebutThread = 1  'reactivation thread
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub frmRKnotBuilderLicence_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -52,9 +52,7 @@ Public Class WindowsTests
             Assert.Equal("Nom :", Vue.lblNom.Text)
             Assert.Equal("", Defaut(Vue))
         Finally
-            ' Close (Annuler) ferait valider sous Mono tous les champs vides, qui se renvoient le
-            ' focus (Select dans Validating) jusqu'au débordement de pile : la fenêtre est détruite.
-            Vue.Dispose()
+            Vue.Cancel.PerformClick()
         End Try
     End Sub
 
@@ -65,11 +63,10 @@ Public Class WindowsTests
         Dim Vue = MyProject.Forms.frmRKnotBuilderAPropos
         Fenetres.Attendre(Function() Vue.Visible)
         Try
-            Dim Info = MyProject.Application.Info
-            Assert.Equal(Info.ProductName, Vue.LabelProductName.Text)
-            Assert.Equal("Version " & Info.Version.ToString, Vue.LabelVersion.Text)
-            Assert.Equal(Info.Copyright, Vue.LabelCopyright.Text)
-            Assert.Equal(Info.CompanyName, Vue.LabelCompanyName.Text)
+            Assert.Equal("RKnot Builder", Vue.LabelProductName.Text)
+            Assert.Equal("Version 3.0.0.0", Vue.LabelVersion.Text)
+            Assert.Equal("Copyright © IxveTia 2009", Vue.LabelCopyright.Text)
+            Assert.Equal("IxveTia", Vue.LabelCompanyName.Text)
             Assert.Equal("", Defaut(Vue))
         Finally
             Vue.OKButton.PerformClick()
