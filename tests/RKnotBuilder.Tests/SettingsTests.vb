@@ -82,6 +82,25 @@ Public Class SettingsTests
         Assert.Equal(0, ZTR.Information)
     End Sub
 
+    <Fact>
+    Public Sub CodeSaisi_RefuseLeProgrammeResteEnDemonstration()
+        Dim f = Principale()
+        With RKnotBuilderGlobal.Information
+            .LicenceNom = "Dupont" : .LicencePrenom = "Jean" : .LicenceEmail = "jean.dupont@exemple.fr"
+        End With
+        f.DemandeToolStripMenuItem.Tag = 1
+        f.DemandeToolStripMenuItem.PerformClick()
+        Dim Licence = MyProject.Forms.frmRKnotBuilderLicence
+        Licence.txtCode.Text = "ABCDE12345"
+        f.Label9.Text = ""
+        Licence.btnemail.PerformClick()
+        Assert.True(Attendre(Function() f.Label9.Text <> ""))
+        Dim Demonstration = New System.Resources.ResourceManager("RKnot_Builder.MessageDivers", GetType(frmRKnot).Assembly).GetString("Message54", Threading.Thread.CurrentThread.CurrentUICulture)
+        Assert.Equal(Demonstration, f.Label9.Text)
+        Assert.Equal(0, ZTR.Reponse)
+        Assert.True(f.DémoToolStripMenuItem.Available)
+    End Sub
+
     ' Ce que font les threads de démarrage puis Timer2_Tick.
     Private Sub Demarrer(ByVal Controle As RKnotThread)
         For Rang = 0 To 1
