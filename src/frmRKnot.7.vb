@@ -519,9 +519,9 @@ Partial Public Class frmRKnot
     Sub FinDuThreadEventHandler(ByVal Info As String, ByVal Retour As Int32)
 
         ' This handler is raised from a worker thread, so the display is marshalled to the UI
-        ' thread with Invoke. The worker waits until AfficheLabel returns. Removing the handler
-        ' afterwards makes it fire once per subscription.
-        Invoke(New Affichage(AddressOf AfficheLabel), Info, Retour)
+        ' thread with BeginInvoke (under Mono, Invoke during Load ran it on the worker, whose
+        ' Timer1 never ticked). Removing the handler afterwards makes it fire once per subscription.
+        BeginInvoke(New Affichage(AddressOf AfficheLabel), Info, Retour)
         RemoveHandler GestionThread.FinDuThread, AddressOf FinDuThreadEventHandler
 
     End Sub

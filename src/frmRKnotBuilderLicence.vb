@@ -67,7 +67,9 @@ Public Class frmRKnotBuilderLicence
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
-        Me.Dispose()
+        ' Sous Mono, Close fait valider chaque zone, qui se renvoient le focus sans fin : la fenêtre,
+        ' désactivée, est détruite une fois l'événement en cours traité.
+        Enabled = False : BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     Private Sub frmRKnotBuilderLicence_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

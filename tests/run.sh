@@ -4,7 +4,7 @@ set -o pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/RKnotBuilder.Tests/RKnotBuilder.Tests.vbproj -nologo -v q || exit 1
 cd tests/RKnotBuilder.Tests/bin/Debug/net48
-MONO_IOMAP=all mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
+MONO_IOMAP=all timeout 1800 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
     RKnotBuilder.Tests.dll -noshadow -parallel none "$@" | tee /tmp/rknot-tests.log
 rc=$?
 # Ligne de synthèse : « N passed, N failed ».

@@ -23,7 +23,7 @@ Friend Module Fenetres
     Friend Function Principale() As frmRKnot
         Dim f As frmRKnot = MyProject.Forms.frmRKnot
         If Not f.Visible Then f.Show()
-        Attendre(Function() f.MenuStrip1.Enabled AndAlso Not f.Timer2.Enabled, 30000)
+        Attendre(Function() f.MenuStrip1.Enabled AndAlso Not (f.Timer.Enabled OrElse f.Timer1.Enabled OrElse f.Timer2.Enabled), 30000)
         Attendre(Function() False, 300)
         Return f
     End Function
