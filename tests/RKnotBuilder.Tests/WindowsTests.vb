@@ -23,6 +23,17 @@ Public Class WindowsTests
     End Function
 
     <Fact>
+    Public Sub MainWindowShowsTheKnotInputAfterTheSplash()
+        Dim f = Fenetres.Principale()
+        Assert.True(f.MenuStrip1.Enabled)
+        Assert.False(f.MainLayoutPanel.Visible)
+        Assert.True(f.Label9.Visible)
+        Assert.Equal("Tête de Turc", f.radRKnot1.Text)
+        Assert.Equal("17L x 4B    --    Tête de Turc", f.K60.Text)
+        Assert.Equal("", Defaut(f.TabPage1))
+    End Sub
+
+    <Fact>
     Public Sub ConfigurationOpensFromItsMenu()
         Dim f = Fenetres.Principale()
         Dim Vue As frmRKnotConfiguration = Nothing, Constat As String = Nothing
