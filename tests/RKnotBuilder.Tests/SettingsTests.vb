@@ -7,7 +7,7 @@ Imports RKnot_Builder.My
 Public Class SettingsTests
     Implements IDisposable
 
-    Private ReadOnly Fichier As String = IO.Path.Combine(MyProject.Application.Info.DirectoryPath, "RKnotBuilder.cfg")
+    Private ReadOnly Fichier As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmRKnot).Assembly.Location), "RKnotBuilder.cfg")
     Private ReadOnly GardeFichier As Byte() = If(IO.File.Exists(Fichier), IO.File.ReadAllBytes(Fichier), Nothing)
     Private ReadOnly GardeInformation As Config = RKnotBuilderGlobal.Information
     Private ReadOnly GardeZTR As GestionRKnotBuilder = ZTR
@@ -80,6 +80,25 @@ Public Class SettingsTests
         ' la relecture du fichier seule suffit aussi à refuser
         Controle.ValidRKnot(0)
         Assert.Equal(0, ZTR.Information)
+    End Sub
+
+    <Fact>
+    Public Sub CodeSaisi_RefuseLeProgrammeResteEnDemonstration()
+        Dim f = Principale()
+        With RKnotBuilderGlobal.Information
+            .LicenceNom = "Dupont" : .LicencePrenom = "Jean" : .LicenceEmail = "jean.dupont@exemple.fr"
+        End With
+        f.DemandeToolStripMenuItem.Tag = 1
+        f.DemandeToolStripMenuItem.PerformClick()
+        Dim Licence = MyProject.Forms.frmRKnotBuilderLicence
+        Licence.txtCode.Text = "ABCDE12345"
+        f.Label9.Text = ""
+        Licence.btnemail.PerformClick()
+        Assert.True(Attendre(Function() f.Label9.Text <> ""))
+        Dim Demonstration = New System.Resources.ResourceManager("RKnot_Builder.MessageDivers", GetType(frmRKnot).Assembly).GetString("Message54", Threading.Thread.CurrentThread.CurrentUICulture)
+        Assert.Equal(Demonstration, f.Label9.Text)
+        Assert.Equal(0, ZTR.Reponse)
+        Assert.True(f.DémoToolStripMenuItem.Available)
     End Sub
 
     ' Ce que font les threads de démarrage puis Timer2_Tick.
