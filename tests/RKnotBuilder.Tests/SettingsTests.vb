@@ -7,6 +7,8 @@ Imports RKnot_Builder.My
 Public Class SettingsTests
     Implements IDisposable
 
+    ' La fenêtre d'abord : elle crée ZTR.Gestion et ZTR.Lecture, que Dispose rend ensuite.
+    Private ReadOnly Fenetre As frmRKnot = Principale()
     Private ReadOnly Fichier As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmRKnot).Assembly.Location), "RKnotBuilder.cfg")
     Private ReadOnly GardeFichier As Byte() = If(IO.File.Exists(Fichier), IO.File.ReadAllBytes(Fichier), Nothing)
     Private ReadOnly GardeInformation As Config = RKnotBuilderGlobal.Information
@@ -84,7 +86,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub CodeSaisi_RefuseLeProgrammeResteEnDemonstration()
-        Dim f = Principale()
+        Dim f = Fenetre
         With RKnotBuilderGlobal.Information
             .LicenceNom = "Dupont" : .LicencePrenom = "Jean" : .LicenceEmail = "jean.dupont@exemple.fr"
         End With
