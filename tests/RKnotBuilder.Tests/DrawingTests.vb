@@ -15,8 +15,9 @@ Public Class DrawingTests
         Next
     End Sub
 
-    ' Répond au prochain dialogue de fichier (une fenêtre de la boucle modale) avec ce nom.
-    Private Sub RepondreDialogue(ByVal Nom As String)
+    ' Répond au prochain dialogue de fichier (une fenêtre de la boucle modale) avec ce nom ; la
+    ' minuterie rendue est à libérer après la commande.
+    Private Function RepondreDialogue(ByVal Nom As String) As Timer
         Dim Minuterie As New Timer With {.Interval = 300}
         AddHandler Minuterie.Tick, Sub()
                                        For Each Dialogue As Form In Application.OpenForms
@@ -29,7 +30,8 @@ Public Class DrawingTests
                                        Next
                                    End Sub
         Minuterie.Start()
-    End Sub
+        Return Minuterie
+    End Function
 
     ' Clic gauche sur le dessin, comme la souris : appui puis relâchement au même point.
     Private Sub Cliquer(ByVal f As frmRKnot, ByVal X As Integer, ByVal Y As Integer)
@@ -103,8 +105,9 @@ Public Class DrawingTests
         Dim f = Principale()
         Dim Fichier = IO.Path.Combine(IO.Path.GetTempPath(), "Essai" & Guid.NewGuid.ToString("N") & ".Rkb")
         f.NouveauToolStripButton.PerformClick()
-        RepondreDialogue(Fichier)
-        f.EnregistrerToolStripButton.PerformClick()
+        Using RepondreDialogue(Fichier)
+            f.EnregistrerToolStripButton.PerformClick()
+        End Using
         Assert.False(IO.File.Exists(Fichier))
         Assert.Equal(MessageDivers("Message41"), f.Warning.GetError(f.lblWarning))
 
@@ -113,13 +116,15 @@ Public Class DrawingTests
         f.btnRKnot.PerformClick()
         Dim Lecture = f.txtResultat.Text
         Assert.NotEqual("", Lecture)
-        RepondreDialogue(Fichier)
-        f.EnregistrerToolStripMenuItem.PerformClick()
+        Using RepondreDialogue(Fichier)
+            f.EnregistrerToolStripMenuItem.PerformClick()
+        End Using
         Assert.Equal("20 27 1" & vbCrLf & "1100110011001100110", IO.File.ReadAllText(Fichier))
 
         f.NouveauToolStripButton.PerformClick()
-        RepondreDialogue(Fichier)
-        f.OuvrirToolStripMenuItem.PerformClick()
+        Using RepondreDialogue(Fichier)
+            f.OuvrirToolStripMenuItem.PerformClick()
+        End Using
         Assert.Equal({"20", "27", "1"}, {f.txtLead.Text, f.txtBight.Text, ZTC.TypeKnot.ToString})
         Assert.Equal(Lecture, f.txtResultat.Text)
         IO.File.Delete(Fichier)
