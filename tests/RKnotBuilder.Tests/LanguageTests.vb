@@ -8,7 +8,7 @@ Imports RKnot_Builder.My
 Public Class LanguageTests
     Implements IDisposable
 
-    Private ReadOnly Fichier As String = IO.Path.Combine(MyProject.Application.Info.DirectoryPath, "RKnotBuilder.cfg")
+    Private ReadOnly Fichier As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmRKnot).Assembly.Location), "RKnotBuilder.cfg")
     Private ReadOnly GardeFichier As Byte() = If(IO.File.Exists(Fichier), IO.File.ReadAllBytes(Fichier), Nothing)
     Private ReadOnly GardeInformation As Config = RKnotBuilderGlobal.Information
     Private ReadOnly GardeZTR As GestionRKnotBuilder = ZTR
