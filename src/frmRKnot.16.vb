@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports FonctionDiversC
-
 Partial Public Class frmRKnot
     Inherits System.Windows.Forms.Form
 
@@ -32,7 +30,7 @@ Partial Public Class frmRKnot
             .PDFSetFont(cPDF.PDFFontNme.FONT_ARIAL, 12, cPDF.PDFFontStl.FONT_NORMAL)
             .PDFTextOut(lblLead.Text & " " & ZTC.Lead, 50, 160)
             .PDFTextOut(lblBight.Text & " " & ZTC.Bight, 50, 178)
-            .PDFTextOut(Label4.Text & " " & FonctionC.Pgcd(ZTC.Lead, ZTC.Bight), 50, 196)
+            .PDFTextOut(Label4.Text & " " & ZTC.ControlPGCD, 50, 196)
             .PDFTextOut(lstResultat.Columns(2).Text, 50, 214)
             ' la miniature, centrée, à l'échelle de la place restante
             With RKnotImage.Image
