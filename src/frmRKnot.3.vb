@@ -48,12 +48,15 @@ Partial Public Class frmRKnot
     Private Sub tabRKnot_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles tabRKnot.Selecting
         OutilsDessin.Visible = False : OutilsDessinLibre.Visible = False
         THToolTip.InitialDelay = 50 : THToolTip.AutoPopDelay = 10000
-        If FonctionC.Pgcd(ZTC.Lead, ZTC.Bight) <> 1 Then Beep() : tabRKnot.SelectTab(0) : Exit Sub
+        If FonctionC.Pgcd(ZTC.Lead, ZTC.Bight) <> 1 Then Beep() : e.Cancel = (e.TabPageIndex <> 0) : Exit Sub
         Select Case e.TabPageIndex
             Case 0
                 tabDessin.Text = ZTR.NomTabDessin
             Case 1 : EditionToolStripMenuItem1.Enabled = True : DonnéesToolStripMenuItem.Enabled = False
             Case 2 : If ZTR.Information = 0 And ZTC.Lead And ZTC.Bight Then Me.Enabled = False
+                ' Mono ne remet l'en-tête de lstResultat au-dessus de ses lignes qu'en la mettant en page visible
+                ' (CalculTHK la change onglet caché) : la mise en page est refaite une fois l'onglet affiché.
+                BeginInvoke(New MethodInvoker(AddressOf lstResultat.EndUpdate))
             Case 3 : EditionToolStripMenuItem1.Enabled = False : DonnéesToolStripMenuItem.Enabled = True
             Case 5
                 Try

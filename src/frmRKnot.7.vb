@@ -271,10 +271,10 @@ Partial Public Class frmRKnot
             Next
 
             If ZTC.CptOver >= ZTC.CptTotal / 2 Then
-                txtResultat.Text = ZTC.Ecriture
+                txtResultat.Text = ZTC.Ecriture : ZTR.Indicateurtxt = 0
                 lstResultat.Columns(2).Text = "Over : " + ZTC.CptOver.ToString + "  Under : " + (ZTC.CptTotal - ZTC.CptOver).ToString
             Else
-                txtResultat.Text = ZTC.EcritureInverse
+                txtResultat.Text = ZTC.EcritureInverse : ZTR.Indicateurtxt = 1
                 lstResultat.Columns(2).Text = "Over : " + (ZTC.CptTotal - ZTC.CptOver).ToString + "  Under : " + ZTC.CptOver.ToString
             End If
             txtNbOver.Text = ZTC.CptOver.ToString
