@@ -201,6 +201,8 @@ Partial Public Class frmRKnot
 
             ' donne le focus au Textbox
             txtLead.Select()
+            ' Largeurs des zones des barres d'outils du dessin (Mono n'y applique pas leur Size)
+            txtHPDessin.TextBox.MinimumSize = txtHPDessin.Size : ToolStriptxtSauv.TextBox.MinimumSize = ToolStriptxtSauv.Size
 
             ' Info and Info1 hold the same two letters in opposite order.
             Info(0) = "U"

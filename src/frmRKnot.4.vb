@@ -110,9 +110,9 @@ Partial Public Class frmRKnot
                         txtCodeHP1.Text &= CodeHP1(i).Replace("2", "-") & vbNewLine
                     Next
                     If ValeurInit = (ZTC.Lead - 1) * ZTC.Bight Then
+                        ZTC.NoeudIncomplet = 0
                         btnTH_Click(sender, e)
                         NoeudFiniToolStripMenuItem_Click(sender, e)
-                        ZTC.NoeudIncomplet = 0
                     End If
             End Select
             NumeroHP = 0
@@ -199,6 +199,8 @@ Partial Public Class frmRKnot
     End Sub
     Private Sub PictureBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox.MouseMove
         Dim AncienLargeur, AncienneHauteur As Integer
+        ' Sous Mono, la molette va au contrôle qui a le focus : le dessin le prend sous la souris.
+        PictureBox.Select()
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The old size is taken before point 1 moves, so the second call below can erase the
             ' previous frame.

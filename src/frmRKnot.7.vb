@@ -126,7 +126,7 @@ Partial Public Class frmRKnot
                 Dim SauveCouleur1Over As Int32
                 Dim SauveCouleur1Under As Int32
                 Dim SauveInterColonne As Int32
-                Dim SauveZoom As Int32
+                Dim SauveZoom As Double
 
                 SauveCouleurFond = Information.CouleurFond
                 SauveQuadrillage = Information.Quadrillage

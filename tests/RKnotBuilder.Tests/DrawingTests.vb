@@ -2,7 +2,8 @@ Imports FonctionDiversC
 Imports RKnot_Builder.RKnotBuilderGlobal
 
 ''' <summary>
-''' Cadre du dessin, miniature, saisie au clavier, enregistrement (issue 7) et FonctionC (issue 5).
+''' Cadre du dessin, miniature, saisie au clavier, enregistrement (issue 7), FonctionC (issue 5), zoom gardé
+''' après la miniature et pas à pas du type 3 (issue 13).
 ''' </summary>
 Public Class DrawingTests
 
@@ -171,6 +172,45 @@ Public Class DrawingTests
             Assert.Equal(c Mod 2 = 1, ZTC.ColumnRang(c, 5) <> 0)
             Assert.Equal(0, ZTC.ColumnRang(c, 4) + ZTC.ColumnRang(c, 6))
         Next
+    End Sub
+
+    ' Croisements dessinés : centres (colonne et rang de même parité) à la couleur Over 1 ou Under 1.
+    Private Function Croisements(ByVal f As frmRKnot, ByVal Image As Bitmap, ByVal InterColonne As Integer) As Integer
+        Dim InterRang = InterColonne * Math.Tan(Math.PI / 6)
+        Return (From c In Enumerable.Range(1, ZTC.Lead - 1) From r In Enumerable.Range(0, 2 * ZTC.Bight) Where (c + r) Mod 2 = 0
+                Select Image.GetPixel(2 + c * InterColonne, CInt(f.PictureBox.Height - 2 - InterRang * (2 / 3 + r))).ToArgb) _
+                .Count(Function(p) p = Information.Couleur1Over OrElse p = Information.Couleur1Under)
+    End Function
+
+    <Fact>
+    Public Sub Zoom_GardeApresLaMiniature_LeNoeudFiniALesCroisements()
+        Dim f = Principale()
+        Dim Appui = Sub(Article As ToolStripItem) GetType(ToolStripItem).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Article, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Appui(f.ToolStripMenuItem7) ' Zoom 50 %
+        Try
+            f.K60.PerformClick() ' 17 Lead x 4 Bight, type 0
+            Dim Image = Dessin(f)
+            Assert.Equal(0.5, ZTC.Zoom)
+            Assert.Equal(64, Croisements(f, Image, 12))
+        Finally
+            Appui(f.ToolStripMenuItem9) ' Zoom 100 %
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PasAPas_Type3_LaGrillePleineDonneLeNoeudSansAvertissement()
+        Dim f = Principale()
+        f.K63.PerformClick() ' 14 Lead x 15 Bight, type 3
+        Dessin(f)
+        f.btnDessinLibre.PerformClick()
+        ' Toute la grille choisie d'un glissé de la souris, puis remplie en Over.
+        For Each Pas In {Tuple.Create("OnMouseDown", 0), Tuple.Create("OnMouseMove", 1), Tuple.Create("OnMouseUp", 1)}
+            GetType(Control).GetMethod(Pas.Item1, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.PictureBox, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Pas.Item2 * (f.PictureBox.Width - 1), Pas.Item2 * (f.PictureBox.Height - 1), 0)})
+        Next
+        f.ToolStripOver.PerformClick()
+        f.btnPasAPas.PerformClick()
+        Assert.Equal("", f.Warning.GetError(f.lblWarning))
+        Assert.Equal(13 * 15, Croisements(f, CType(f.PictureBox.Image, Bitmap), 24))
     End Sub
 
     Private Function MessageDivers(ByVal Nom As String) As String
