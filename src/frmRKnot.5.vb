@@ -126,6 +126,7 @@ Partial Public Class frmRKnot
             Rang = ((Rang + 1) Mod Information.MaxSauvegarde)
             Information.RangSauvegarde = Rang
             Licence.SerialSauve()
+            tabRKnot.SelectTab(4) '--- onglet affiché avant de bâtir la grille, sinon Mono donne une largeur nulle et cache l'en-tête
             InitlstRowCol()
             NbCaractere = Information.LargeurlstRowCol
             ' Column 0 holds the row number, so the grid has Lead - 1 cell columns.
@@ -194,7 +195,6 @@ Partial Public Class frmRKnot
                 Creer_txt(i, Xcb, 2, NbCaractere)
                 Xcb = Xcb + NbCaractere + 8
             Next i
-            tabRKnot.SelectTab(4)
             ' In row 0 the first box that takes input is box 1.
             Cont2.Panel2.Controls(1).Select()
             txtRang.Text = "0" '--- si = 0 colone sinon rang 
@@ -355,15 +355,15 @@ Partial Public Class frmRKnot
     End Sub
 
     Private Sub InitlstRowCol()
-        Dim Colonne As ColumnHeader
+        Dim i As Integer
 
         lblRowCol.Visible = False
         ' Old entry boxes are removed before new ones are made for the new column count.
         Cont2.Panel2.Controls.Clear()
         lstRowCol.Items.Clear()
         With lstRowCol
-            For Each Colonne In .Columns
-                If Colonne.Index Then .Columns.Remove(Colonne)
+            For i = .Columns.Count - 1 To 1 Step -1
+                .Columns.RemoveAt(i)
             Next
         End With
     End Sub

@@ -42,6 +42,7 @@ Partial Public Class frmRKnot
 
             Case ControlChars.Cr
 
+                e.Handled = True '--- sinon Mono tape le retour dans la case
                 ' txtRang must hold a valid row number, since it indexes both lstRowCol.Items and
                 ' SauvMatrice.
                 NumeroPoint = txtRang.Text
