@@ -225,13 +225,13 @@ Partial Public Class frmRKnot
             ' A start type outside 0 to 3 selects no knot type.
             Select Case Information.TypDemarrage
                 Case 0
-                    radRKnot1.Select()
+                    radRKnot1.Checked = True : radRKnot1_Click(radRKnot1, e)
                 Case 1
-                    radRKnot2.Select()
+                    radRKnot2.Checked = True : radRKnot1_Click(radRKnot2, e)
                 Case 2
-                    radRKnot3.Select()
+                    radRKnot3.Checked = True : radRKnot1_Click(radRKnot3, e)
                 Case 3
-                    radRKnot4.Select()
+                    radRKnot4.Checked = True : radRKnot1_Click(radRKnot4, e)
             End Select
             ZTC.Zoom = 1
             RKnotImage_Click(sender, e)

@@ -234,7 +234,7 @@ Partial Public Class frmRKnot
         Dim Key As Integer
 
 
-        RKnotOuvrir.InitialDirectory = Information.RepertoireTravail
+        RKnotOuvrir.InitialDirectory = Information.RepertoireTravail.Trim
         RKnotOuvrir.Filter = "RKnot Builder|*.Rkb"
         RKnotOuvrir.FileName = ""
 
@@ -281,7 +281,7 @@ Partial Public Class frmRKnot
             If Erreur = 0 Then
 
                 ' The caller's Tag is kept in trame while Tag holds the knot type, and it is
-                ' restored once the file is accepted.
+                ' restored once the type is read, whether the file is accepted or not.
                 trame = sender.Tag
                 sender.Tag = Key
 
@@ -331,6 +331,7 @@ Partial Public Class frmRKnot
                             Next
                             ' Any line that is too short or too wide throws. The rest of the load
                             ' is then skipped, but lead, bight and type are still set below.
+                            ZTC.Lead = HP1 : ZTC.Bight = HP2 : CalculTableDesC() : CalculRow()
                             CalculTrame()
                             RedessineLeNoeud(1)
                         Catch ex As Exception
@@ -338,12 +339,11 @@ Partial Public Class frmRKnot
                     Case Else
                         Erreur = 1
                 End Select
+                sender.Tag = trame
                 If Erreur = 0 Then
                     txtLead.Text = HP1
                     txtBight.Text = HP2
                     ZTC.TypeKnot = Key
-
-                    sender.Tag = trame
 
                     ' Tabs 4 and 5 need their views reset, because the knot on screen is now a
                     ' different one.

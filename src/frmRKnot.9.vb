@@ -604,7 +604,7 @@ Partial Public Class frmRKnot
         ' the value is shown.
         If ZTC.ControlPGCD = 1 Then
             RaZ(1)
-            btnTH_Click(sender, e)
+            btnTH_Click(btnRKnot, e)
             lblBight.Select()
 
         End If

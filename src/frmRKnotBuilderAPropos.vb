@@ -29,7 +29,10 @@ Public NotInheritable Class frmRKnotBuilderAPropos
 
     Private Sub LinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel.LinkClicked
         ' The link text is used as the mail address, and the default mail client opens it.
-        System.Diagnostics.Process.Start("mailto:" & LinkLabel.Text)
+        Try
+            System.Diagnostics.Process.Start("mailto:" & LinkLabel.Text)
+        Catch Ex As Exception
+        End Try
     End Sub
 
 End Class

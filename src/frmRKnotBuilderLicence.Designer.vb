@@ -144,6 +144,7 @@ Partial Class frmRKnotBuilderLicence
         '
         'Cancel
         '
+        Me.Cancel.CausesValidation = False
         Me.Cancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         resources.ApplyResources(Me.Cancel, "Cancel")
         Me.Cancel.Name = "Cancel"
@@ -161,6 +162,7 @@ Partial Class frmRKnotBuilderLicence
         Me.GroupBox2.Controls.Add(Me.btnemail)
         Me.GroupBox2.Controls.Add(Me.Cancel)
         resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.CausesValidation = False
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.TabStop = False
         '

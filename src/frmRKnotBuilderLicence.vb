@@ -67,7 +67,7 @@ Public Class frmRKnotBuilderLicence
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
-        ' Sous Mono, Close fait valider chaque zone, qui se renvoient le focus sans fin : la fenêtre,
+        ' Sous Mono, Close fait valider chaque zone, et une zone invalide l'annule : la fenêtre,
         ' désactivée, est détruite une fois l'événement en cours traité.
         Enabled = False : BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
@@ -95,7 +95,7 @@ Public Class frmRKnotBuilderLicence
         If sender.Text.Length < 3 Then
             ErrorProvider.SetError(CType(sender, Control), MessageRessource.GetString("Message39"))
             Beep()
-            sender.Select()
+            e.Cancel = True
         Else
             ErrorProvider.Clear()
             Indic = Indic Or sender.Tag
@@ -117,7 +117,7 @@ Public Class frmRKnotBuilderLicence
             Exit Sub
         End If
         Beep()
-        txtMail.Select()
+        e.Cancel = True
     End Sub
 
     Private Sub txtCode_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCode.Validating
@@ -138,7 +138,7 @@ Public Class frmRKnotBuilderLicence
         If txtCode.Text.Length < 10 Then
             ErrorProvider.SetError(txtCode, MessageRessource.GetString("Message35"))
             Beep()
-            txtCode.Select()
+            e.Cancel = True
         Else
             Indic = Indic Or sender.Tag
         End If

@@ -103,6 +103,20 @@ Public Class SettingsTests
         Assert.True(f.DémoToolStripMenuItem.Available)
     End Sub
 
+    ' Type de noeud au démarrage "Codage en rang" : à l'ouverture suivante de la fenêtre principale,
+    ' il est coché et sa zone de séquence montrée.
+    <Fact>
+    Public Sub TypeDeDemarrage_CocheAuDemarrageSuivant()
+        RKnotBuilderGlobal.Information.TypDemarrage = 2
+        Call New RKnotSerial().SerialSauve()
+        Using f As New frmRKnot()
+            f.Show()
+            Assert.True(f.radRKnot3.Checked)
+            Assert.True(f.txtCodeHP1.Visible)
+            Assert.True(f.Enabled)
+        End Using
+    End Sub
+
     ' Ce que font les threads de démarrage puis Timer2_Tick.
     Private Sub Demarrer(ByVal Controle As RKnotThread)
         For Rang = 0 To 1

@@ -22,6 +22,28 @@ Public Class WindowsTests
         Return ""
     End Function
 
+    ' Message de la limite de démonstration (Lead ou Bight trop petit), dans la langue en cours.
+    Private Shared Function Demonstration() As String
+        Return New System.Resources.ResourceManager("RKnot_Builder.MessageDivers", GetType(frmRKnot).Assembly).GetString("Message40")
+    End Function
+
+    ' Répond aux fenêtres modales de la prochaine commande : le dialogue de fichier reçoit ce nom,
+    ' une boîte de message est fermée par OK. La minuterie rendue est à libérer après la commande.
+    Private Shared Function Repondre(ByVal Nom As String) As Timer
+        Dim Minuterie As New Timer With {.Interval = 300}
+        AddHandler Minuterie.Tick, Sub()
+                                       For Each Dialogue As Form In Application.OpenForms
+                                           If Dialogue.Modal Then
+                                               Dim Saisie = Dialogue.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                               If Saisie Is Nothing Then Dialogue.DialogResult = DialogResult.OK Else Saisie.Text = Nom : CType(Dialogue.AcceptButton, Button).PerformClick()
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+        Minuterie.Start()
+        Return Minuterie
+    End Function
+
     <Fact>
     Public Sub MainWindowShowsTheKnotInputAfterTheSplash()
         Dim f = Fenetres.Principale()
@@ -98,6 +120,60 @@ Public Class WindowsTests
             Vue.btnEffacer.PerformClick()
         End Try
         Assert.Equal(0, ZTC.PostIt)
+    End Sub
+
+    ' Nom de deux lettres puis Tab : l'icône d'erreur s'affiche et le curseur reste dans le nom,
+    ' sans que les zones invalides se renvoient le focus (débordement de pile sous Mono).
+    <Fact>
+    Public Sub LicenceNomTropCourt_LeCurseurResteDansLeNom()
+        Dim f = Fenetres.Principale()
+        f.DemandeToolStripMenuItem.Tag = 0
+        f.DemandeToolStripMenuItem.PerformClick()
+        Dim Vue = MyProject.Forms.frmRKnotBuilderLicence
+        Fenetres.Attendre(Function() Vue.Visible)
+        Try
+            Vue.txtNom.Select()
+            Vue.txtNom.Text = "Li"
+            Vue.SelectNextControl(Vue.txtNom, True, True, True, True)
+            Assert.Same(Vue.txtNom, Vue.ActiveControl)
+            Assert.NotEqual("", Vue.ErrorProvider.GetError(Vue.txtNom))
+        Finally
+            Vue.Cancel.PerformClick()
+        End Try
+    End Sub
+
+    ' Racine II du Démo 17L x 4B (13L x 3B) : refusée comme par Calculer, message de démonstration.
+    <Fact>
+    Public Sub RacineDuDemo_RefuseeEnDemonstration()
+        Dim f = Fenetres.Principale()
+        f.tabRKnot.SelectTab(0)
+        f.K60.PerformClick()
+        Assert.Equal("13", f.txtEnlargRootLeadII.Text)
+        f.btnRacineTypeII.PerformClick()
+        Assert.Equal("", f.txtLead.Text)
+        Assert.Equal(Demonstration(), f.Warning.GetError(f.lblLead))
+    End Sub
+
+    ' Un fichier de type inconnu (9, comme le Tag d'un noeud Démo) est refusé ; l'ouverture suivante
+    ' par le même menu garde la limite de démonstration : 17L x 4B refusé.
+    <Fact>
+    Public Sub OuvrirTypeInconnu_LaLimiteReste()
+        Dim f = Fenetres.Principale()
+        Dim Inconnu = IO.Path.Combine(IO.Path.GetTempPath(), "Inconnu" & Guid.NewGuid.ToString("N") & ".Rkb")
+        Dim Petit = IO.Path.Combine(IO.Path.GetTempPath(), "Petit" & Guid.NewGuid.ToString("N") & ".Rkb")
+        IO.File.WriteAllText(Inconnu, "17 4 9" & vbCrLf)
+        IO.File.WriteAllText(Petit, "17 4 0" & vbCrLf)
+        Try
+            For Each Fichier In {Inconnu, Petit}
+                Using Repondre(Fichier)
+                    f.OuvrirToolStripMenuItem.PerformClick()
+                End Using
+            Next
+            Assert.Equal("", f.txtLead.Text)
+            Assert.Equal(Demonstration(), f.Warning.GetError(f.lblLead))
+        Finally
+            IO.File.Delete(Inconnu) : IO.File.Delete(Petit)
+        End Try
     End Sub
 
 End Class
