@@ -16,24 +16,6 @@ Public Class DrawingTests
         Next
     End Sub
 
-    ' Répond au prochain dialogue de fichier (une fenêtre de la boucle modale) avec ce nom ; la
-    ' minuterie rendue est à libérer après la commande.
-    Private Function RepondreDialogue(ByVal Nom As String) As Timer
-        Dim Minuterie As New Timer With {.Interval = 300}
-        AddHandler Minuterie.Tick, Sub()
-                                       For Each Dialogue As Form In Application.OpenForms
-                                           If Dialogue.AcceptButton IsNot Nothing AndAlso Not TypeOf Dialogue Is frmRKnot Then
-                                               Minuterie.Stop()
-                                               Dialogue.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Nom
-                                               CType(Dialogue.AcceptButton, Button).PerformClick()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-        Minuterie.Start()
-        Return Minuterie
-    End Function
-
     ' Clic gauche sur le dessin, comme la souris : appui puis relâchement au même point.
     Private Sub Cliquer(ByVal f As frmRKnot, ByVal X As Integer, ByVal Y As Integer)
         Dim Clic As New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)
@@ -106,7 +88,7 @@ Public Class DrawingTests
         Dim f = Principale()
         Dim Fichier = IO.Path.Combine(IO.Path.GetTempPath(), "Essai" & Guid.NewGuid.ToString("N") & ".Rkb")
         f.NouveauToolStripButton.PerformClick()
-        Using RepondreDialogue(Fichier)
+        Using Repondre(Fichier)
             f.EnregistrerToolStripButton.PerformClick()
         End Using
         Assert.False(IO.File.Exists(Fichier))
@@ -117,13 +99,13 @@ Public Class DrawingTests
         f.btnRKnot.PerformClick()
         Dim Lecture = f.txtResultat.Text
         Assert.NotEqual("", Lecture)
-        Using RepondreDialogue(Fichier)
+        Using Repondre(Fichier)
             f.EnregistrerToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal("20 27 1" & vbCrLf & "1100110011001100110", IO.File.ReadAllText(Fichier))
 
         f.NouveauToolStripButton.PerformClick()
-        Using RepondreDialogue(Fichier)
+        Using Repondre(Fichier)
             f.OuvrirToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal({"20", "27", "1"}, {f.txtLead.Text, f.txtBight.Text, ZTC.TypeKnot.ToString})
@@ -212,9 +194,5 @@ Public Class DrawingTests
         Assert.Equal("", f.Warning.GetError(f.lblWarning))
         Assert.Equal(13 * 15, Croisements(f, CType(f.PictureBox.Image, Bitmap), 24))
     End Sub
-
-    Private Function MessageDivers(ByVal Nom As String) As String
-        Return New Resources.ResourceManager("RKnot_Builder.MessageDivers", GetType(frmRKnot).Assembly).GetString(Nom)
-    End Function
 
 End Class

@@ -22,28 +22,6 @@ Public Class WindowsTests
         Return ""
     End Function
 
-    ' Message de la limite de démonstration (Lead ou Bight trop petit), dans la langue en cours.
-    Private Shared Function Demonstration() As String
-        Return New System.Resources.ResourceManager("RKnot_Builder.MessageDivers", GetType(frmRKnot).Assembly).GetString("Message40")
-    End Function
-
-    ' Répond aux fenêtres modales de la prochaine commande : le dialogue de fichier reçoit ce nom,
-    ' une boîte de message est fermée par OK. La minuterie rendue est à libérer après la commande.
-    Private Shared Function Repondre(ByVal Nom As String) As Timer
-        Dim Minuterie As New Timer With {.Interval = 300}
-        AddHandler Minuterie.Tick, Sub()
-                                       For Each Dialogue As Form In Application.OpenForms
-                                           If Dialogue.Modal Then
-                                               Dim Saisie = Dialogue.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                               If Saisie Is Nothing Then Dialogue.DialogResult = DialogResult.OK Else Saisie.Text = Nom : CType(Dialogue.AcceptButton, Button).PerformClick()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-        Minuterie.Start()
-        Return Minuterie
-    End Function
-
     <Fact>
     Public Sub MainWindowShowsTheKnotInputAfterTheSplash()
         Dim f = Fenetres.Principale()
@@ -151,7 +129,7 @@ Public Class WindowsTests
         Assert.Equal("13", f.txtEnlargRootLeadII.Text)
         f.btnRacineTypeII.PerformClick()
         Assert.Equal("", f.txtLead.Text)
-        Assert.Equal(Demonstration(), f.Warning.GetError(f.lblLead))
+        Assert.Equal(MessageDivers("Message40"), f.Warning.GetError(f.lblLead))
     End Sub
 
     ' Un fichier de type inconnu (9, comme le Tag d'un noeud Démo) est refusé ; l'ouverture suivante
@@ -170,7 +148,7 @@ Public Class WindowsTests
                 End Using
             Next
             Assert.Equal("", f.txtLead.Text)
-            Assert.Equal(Demonstration(), f.Warning.GetError(f.lblLead))
+            Assert.Equal(MessageDivers("Message40"), f.Warning.GetError(f.lblLead))
         Finally
             IO.File.Delete(Inconnu) : IO.File.Delete(Petit)
         End Try
