@@ -14,6 +14,7 @@ Partial Public Class frmRKnot
         Dim Haut As Integer = CInt(HauteurMoinsDeuxTiers - DeuxBightMoinsUnTiers * InterRang)
         Dim Cadre As New Pen(Color.Red, 2)
         Dim Grille As New Pen(Color.Gray, 1)
+        Dim Rang0 As New Pen(Color.FromArgb(-404443), 4)
         Dim Cpt As Integer
 
         If Information.Quadrillage = 1 Then
@@ -27,7 +28,8 @@ Partial Public Class frmRKnot
         NouveauDessin.DrawLine(Cadre, Largeur, Haut, Largeur, Hauteur)
         NouveauDessin.DrawLine(Cadre, Droite, Haut, Droite, Hauteur)
         NouveauDessin.DrawLine(Cadre, Largeur, Haut, Droite, Haut)
-        NouveauDessin.DrawLine(New Pen(Color.FromArgb(-404443), 4), Largeur, HauteurMoinsDeuxTiers, Droite, HauteurMoinsDeuxTiers)
+        NouveauDessin.DrawLine(Rang0, Largeur, HauteurMoinsDeuxTiers, Droite, HauteurMoinsDeuxTiers)
+        Cadre.Dispose() : Grille.Dispose() : Rang0.Dispose()
 
         ' Les numéros de pins s'écrivent jusqu'à une quarantaine de pixels à droite du cadre et
         ' un peu au-dessus de son haut ; la zone reste dans MyBitMap.

@@ -119,9 +119,9 @@ Partial Public Class frmRKnot
         Dim ValTag As Integer
         Try
             ValTag = sender.tag
-            ' Tags 2 to 7 take a colour from the dialog. Tag 1 restores the defaults, and 8 and 9
-            ' toggle options without the dialog.
-            If ValTag > 1 And ValTag < 8 Then DessinCouleur.ShowDialog()
+            ' Tags 2 to 7 take a colour from the dialog; Cancel there changes nothing. Tag 1 restores
+            ' the defaults, and 8 and 9 toggle options without the dialog.
+            If ValTag > 1 And ValTag < 8 AndAlso DessinCouleur.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             Select Case ValTag
                 Case 1
@@ -399,9 +399,9 @@ Partial Public Class frmRKnot
         End If
         ' lancement du manuel utilisateur
         Try
-            ' The shell resolves a bare file name against the current directory, which is not
-            ' necessarily the program folder. Any failure shows Message49 instead of an error.
-            System.Diagnostics.Process.Start(NomDuFichier)
+            ' The manual is taken from the program folder, whatever the current directory. Any
+            ' failure shows Message49 instead of an error.
+            System.Diagnostics.Process.Start(System.IO.Path.Combine(My.Application.Info.DirectoryPath, NomDuFichier))
         Catch ex As Exception
             MessageBox.Show(MessageRessource.GetString("Message49"), "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

@@ -358,7 +358,11 @@ Partial Public Class frmRKnot
         Dim i As Integer
 
         lblRowCol.Visible = False
-        ' Old entry boxes are removed before new ones are made for the new column count.
+        ' Old entry boxes are removed, and freed with their fonts, before new ones are made for
+        ' the new column count.
+        For Each Zone As Control In Cont2.Panel2.Controls.Cast(Of Control).ToArray()
+            Zone.Dispose() : Zone.Font.Dispose()
+        Next
         Cont2.Panel2.Controls.Clear()
         lstRowCol.Items.Clear()
         With lstRowCol
@@ -438,10 +442,12 @@ Partial Public Class frmRKnot
             FilePut(NumeroInscription, StringSauvegarde)
             FileClose(NumeroInscription)
         Catch ex As System.Exception
+            FileClose(NumeroInscription)
             GestionErreur(ex)
-            ' On a write failure the working folder falls back to the application folder.
+            ' On a write failure the working folder falls back to the application folder, and the
+            ' same file name is kept there for the next saves.
             Information.RepertoireTravail = My.Application.Info.DirectoryPath
-            ZTR.NomFichierSauv = Information.RepertoireTravail.Trim
+            ZTR.NomFichierSauv = Information.RepertoireTravail.Trim & "\" & Mid(ZTR.NomFichierSauv, InStrRev(ZTR.NomFichierSauv, "\") + 1)
             Licence.SerialSauve()
         End Try
     End Sub

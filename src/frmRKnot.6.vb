@@ -250,10 +250,11 @@ Partial Public Class frmRKnot
 
                 NumFile = FreeFile()
                 FileOpen(NumFile, RKnotOuvrir.FileName, OpenMode.Binary, OpenAccess.Read, OpenShare.LockWrite)
-                FileGet(1, Fichier)
+                FileGet(NumFile, Fichier)
                 FileClose(NumFile)
 
             Catch ex As Exception
+                FileClose(NumFile)
                 MsgBox(ex.Message & " " & RKnotOuvrir.FileName, MsgBoxStyle.Critical, "Stop")
                 Exit Sub
             End Try
@@ -330,12 +331,13 @@ Partial Public Class frmRKnot
                                     End Select
                                 Next
                             Next
-                            ' Any line that is too short or too wide throws. The rest of the load
-                            ' is then skipped, but lead, bight and type are still set below.
+                            ' Missing lines or a line too wide throw, and the file is then
+                            ' rejected like a bad header.
                             ZTC.Lead = HP1 : ZTC.Bight = HP2 : CalculTableDesC() : CalculRow()
                             CalculTrame()
                             RedessineLeNoeud(1)
                         Catch ex As Exception
+                            Erreur = 1
                         End Try
                     Case Else
                         Erreur = 1
@@ -367,7 +369,7 @@ Partial Public Class frmRKnot
                     Exit Sub
                 End If
             End If
-            ' This point is reached only for a rejected header or an unknown type.
+            ' This point is reached only for a rejected header, pattern or an unknown type.
             txtCodeHP1.Text = ""
             MsgBox(MessageRessource.GetString("Message51"), MsgBoxStyle.Critical, MessageRessource.GetString("Message45"))
         End If

@@ -213,10 +213,10 @@ Partial Public Class frmRKnot
                 ' X2.
                 If ZTC.Bight <= ZTC.Lead Then GoTo JrmWafou
                 Y1 = CInt(HauteurMoinsDeuxTiers + DeuxInterRangDiv3)
-                PetitXArrivee = Largeur + 0
+                PetitXArrivee = 0
                 GrandYArrivee = (NumeroHP * ZTC.Lead) Mod (ZTC.Bight * 2)
                 PetitYArrivee = CInt(HauteurMoinsDeuxTiers - (GrandYArrivee * InterRang))
-                NouveauDessin.DrawLine(Trait, Largeur + X2, Y1, PetitXArrivee, PetitYArrivee)
+                NouveauDessin.DrawLine(Trait, Largeur + X2, Y1, Largeur + PetitXArrivee, PetitYArrivee)
                 If Indic Then
                     ZTD.XCar(NumeroHP) = PetitXArrivee
                     ZTD.YCar(NumeroHP) = PetitYArrivee
@@ -248,6 +248,7 @@ JrmHashi:
         If Indic Then
             Try : GestionNumeroPin(1, NumeroHP) : Catch ex As Exception : End Try
         End If
+        ImageComplete.Dispose()
         ' Crossings are not redrawn in matrix mode or while the knot is incomplete.
         If ZTD.DessinMatrice Or ZTC.NoeudIncomplet Then Exit Sub
         ' The previous pass gets colour choice 0 and the current one 1, or both get 2 when
@@ -363,6 +364,7 @@ JrmHashi:
                             ZTC.ColumnRang(SourisX, SourisY) = 1
                     End Select
                     PictureBox.Image = MyBitMap
+                    PenGomme.Dispose() : PenTrait.Dispose()
                 End If
             End If
         End If

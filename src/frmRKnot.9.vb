@@ -106,8 +106,9 @@ Partial Public Class frmRKnot
             FileClose(NumFic)
 
         Catch erreur
-            ' On a failed write the working folder falls back to the application folder and the
-            ' save name is reduced to that folder.
+            ' On a failed write the file is closed, the working folder falls back to the
+            ' application folder and the save name is reduced to that folder.
+            FileClose(NumFic)
             GestionErreur(erreur)
             Information.RepertoireTravail = My.Application.Info.DirectoryPath
             ZTR.NomFichierSauv = Information.RepertoireTravail.Trim
@@ -170,6 +171,8 @@ Partial Public Class frmRKnot
                 End If
 
         End Select
+        MonStyleLocal.Dispose() : PolicePinsCouleurFond.Dispose()
+        If Trait IsNot Nothing Then Trait.Dispose()
 
     End Sub
 
@@ -189,6 +192,7 @@ Partial Public Class frmRKnot
 
         GommeFausseCouleur = New Pen(Color.FromArgb(Information.CouleurFond), 4)
         NouveauDessin.DrawLine(GommeFausseCouleur, x - LongTrait - 1, Y - 3, x + LongTrait + 1, Y - 3)
+        flePapier.Dispose() : GommeFausseCouleur.Dispose()
 
     End Sub
     Public Sub PassageEnDessinLibre()
@@ -210,8 +214,8 @@ Partial Public Class frmRKnot
         ZTC.TrameLR = New Integer(0) {}
         ReDim ZTC.ColumnRang(0 To ZTC.Lead - 1, 0 To ZTC.Bight * 2 - 1)
 
-        LongTrait = CInt(LongTrait * ZTC.Zoom)
         LongTrait = Information.LongCroise
+        LongTrait = CInt(LongTrait * ZTC.Zoom)
         For CptHP = NumeroHP To ZTC.Bight * 2 - 1
             CoordonneesHP(0, 0)
 
@@ -492,7 +496,7 @@ Partial Public Class frmRKnot
 
         ' CShort(True) is -1, so the And keeps ColumnRang's value. Types 2 and 3 therefore skip
         ' any cell already set and only fill empty ones, which the zone fill relies on.
-        If CShort(TypeCroisement = 2 Or TypeCroisement = 3) And ZTC.ColumnRang(Colonne, Rang) Then Exit Sub
+        If CShort(TypeCroisement = 2 Or TypeCroisement = 3) And ZTC.ColumnRang(Colonne, Rang) Then GommeFausseCouleur.Dispose() : CroiseOverLocal.Dispose() : Exit Sub
 
         Select Case TypeCroisement
 
@@ -536,6 +540,7 @@ Partial Public Class frmRKnot
                 End If
 
         End Select
+        GommeFausseCouleur.Dispose() : CroiseOverLocal.Dispose()
         PictureBox.Image = MyBitMap
     End Sub
     ''' <summary>
@@ -571,6 +576,7 @@ Partial Public Class frmRKnot
             Case 2
                 NouveauDessin.DrawLine(CroiseOverLocal, AbscisseHP - GrandX, OrdonneeHP - GrandY, AbscisseHP + GrandX, OrdonneeHP + GrandY)
         End Select
+        CroiseOverLocal.Dispose()
 
     End Sub
 #End Region

@@ -28,7 +28,7 @@ Partial Public Class frmRKnotBuilderPostIt
 
     txtPostit.Font = New System.Drawing.Font(Information.FonttxtEdition.Trim(), Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
 
-    ' Sizes below 10, or exactly 20, match no case and keep the designer size.
+    ' Sizes below 10 match no case and keep the designer size.
     Select Case Information.Taille2
 
       Case 10, 11
@@ -41,7 +41,7 @@ Partial Public Class frmRKnotBuilderPostIt
         Me.Size = New Point(330, 200)
       Case 18, 19
         Me.Size = New Point(350, 210)
-      Case Is > 20
+      Case Is >= 20
         Me.Size = New Point(450, 270)
     End Select
 

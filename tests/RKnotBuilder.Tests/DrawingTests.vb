@@ -193,6 +193,32 @@ Public Class DrawingTests
         f.btnPasAPas.PerformClick()
         Assert.Equal("", f.Warning.GetError(f.lblWarning))
         Assert.Equal(13 * 15, Croisements(f, CType(f.PictureBox.Image, Bitmap), 24))
+        ' Les 30 demi-passes une à une : les arrivées sur le bord gauche (Bight > Lead) sont gardées
+        ' en x = 0, hors de la marge Largeur, comme celles du bord droit en x = 14 × 24.
+        For Pas = 1 To 30 : Cliquer(f, 100, 100) : Next
+        Assert.Equal(Enumerable.Range(0, 31).Select(Function(k) If(k Mod 2 = 0, 0, 14 * 24)), ZTD.XCar)
+    End Sub
+
+    ' Couleur du fond : la couleur choisie est gardée ; Annuler dans le dialogue n'y touche pas.
+    <Fact>
+    Public Sub CouleurDuFond_ChoisiePuisAnnuleeResteLaMeme()
+        Dim f = Principale()
+        Dim Avant = Information.CouleurFond
+        Try
+            f.DessinCouleur.Color = Color.Navy
+            Using Repondre("")
+                f.CouleurFondToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Equal(Color.Navy.ToArgb, Information.CouleurFond)
+            f.DessinCouleur.Color = Color.Olive
+            Using Repondre("", DialogResult.Cancel)
+                f.CouleurFondToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Equal(Color.Navy.ToArgb, Information.CouleurFond)
+        Finally
+            Information.CouleurFond = Avant
+            Call New RKnotSerial().SerialSauve()
+        End Try
     End Sub
 
 End Class

@@ -29,14 +29,15 @@ Friend Module Fenetres
     End Function
 
     ' Répond aux fenêtres modales de la prochaine commande : le dialogue de fichier reçoit ce nom,
-    ' une boîte de message est fermée par OK. La minuterie rendue est à libérer après la commande.
-    Friend Function Repondre(ByVal Nom As String) As Timer
+    ' une boîte de message est fermée par OK (ou par la Réponse donnée). La minuterie rendue est à
+    ' libérer après la commande.
+    Friend Function Repondre(ByVal Nom As String, Optional ByVal Reponse As DialogResult = DialogResult.OK) As Timer
         Dim Minuterie As New Timer With {.Interval = 300}
         AddHandler Minuterie.Tick, Sub()
                                        For Each Dialogue As Form In Application.OpenForms
                                            If Dialogue.Modal Then
                                                Dim Saisie = Dialogue.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                               If Saisie Is Nothing Then Dialogue.DialogResult = DialogResult.OK Else Saisie.Text = Nom : CType(Dialogue.AcceptButton, Button).PerformClick()
+                                               If Saisie Is Nothing Then Dialogue.DialogResult = Reponse Else Saisie.Text = Nom : CType(Dialogue.AcceptButton, Button).PerformClick()
                                                Exit For
                                            End If
                                        Next
