@@ -1,6 +1,5 @@
 Imports FonctionDiversC
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents EpaisseurCroisement As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Zoom As System.Windows.Forms.ToolStripMenuItem

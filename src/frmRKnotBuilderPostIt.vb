@@ -65,6 +65,11 @@ Partial Public Class frmRKnotBuilderPostIt
     Me.Close()
   End Sub
 
+  Private Sub OnClicEtPressCtrl(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    b_Down = True
+    PT = e.Location
+  End Sub
+
   Private Sub OnBougeEnCliquant(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, txtInfoPin.MouseMove, txtTitre.MouseMove, txtPostit.MouseMove
     If Not b_Down Then Return
     With Me.Location

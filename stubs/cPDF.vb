@@ -6,7 +6,7 @@ Imports PdfSharpCore.Pdf
 
 ''' <summary>
 ''' Stand-in for the outside PDF class cPDF, which cannot be had: a small replacement written from
-''' its callers (frmRKnot.10.vb, frmRKnot.16.vb) with only the members and enum values they use.
+''' its callers (frmRKnot.Pdf.vb, frmRKnot.ImpressionPdf.vb) with only the members and enum values they use.
 ''' The work is handed on to PdfSharpCore. Coordinates are points from the top-left corner of the
 ''' page; the y of PDFTextOut is the baseline of the text.
 ''' </summary>

@@ -1,7 +1,6 @@
 Option Explicit On
 
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Writes the computed knot to PDFFileName: the title page with the knot's figures and its

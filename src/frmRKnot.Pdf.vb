@@ -3,7 +3,6 @@ Option Explicit On
 Imports FonctionDiversC
 
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     Private Noeud As Bitmap
     Private Delegate Sub Affichage(ByVal A As String, ByVal Indic As Integer)

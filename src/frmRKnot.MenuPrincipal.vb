@@ -1,5 +1,4 @@
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
 
 #Region "Gestion Titulaire"

@@ -1,6 +1,5 @@
 Imports FonctionDiversC
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Trace le cadre du noeud dans NouveauDessin, déjà effacé par l'appelant : les deux bords du

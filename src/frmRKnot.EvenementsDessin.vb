@@ -2,7 +2,6 @@ Imports System.IO.Path
 Imports RKnot_Builder.RKnotBuilderGlobal
 Imports FonctionDiversC.FonctionC
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     Private Tangente30, InterRang, InterBight As Double
     Private InterColonne As Integer

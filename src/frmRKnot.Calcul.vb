@@ -2,7 +2,6 @@ Imports System.Threading
 Imports RKnot_Builder.RKnotBuilderGlobal
 
 Partial Public Class frmRKnot
-    Inherits Form
 
     Private Sub btnTH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRKnot.Click
         'TypeKnot 0 ou Modifie un RKnot ou construit un RKnot+ ou RKnot-

@@ -4,7 +4,6 @@ Imports System.Drawing.Imaging
 Imports System.Resources
 
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
 #Region "Déclaration des constantes et des variables"
 

@@ -1,5 +1,4 @@
 Partial Public Class frmRKnot
-    Inherits Form
 
     Private DeuxBightMoinsUnTiers As Double
     Private GrandXArrivee As Integer

@@ -1,5 +1,4 @@
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
 #Region "Calcul du noeud : trame, croisements, lectures Over / Under"
 

@@ -1,5 +1,4 @@
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         ' Stepping back only works on a finished knot outside grid drawing; otherwise a warning is

@@ -2,7 +2,6 @@ Imports FonctionDiversC
 Imports System.Threading
 Imports System.Text
 Partial Public Class frmRKnot
-    Inherits System.Windows.Forms.Form
 
 #Region "Evènements"
 
