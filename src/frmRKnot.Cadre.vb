@@ -11,7 +11,7 @@ Partial Public Class frmRKnot
     Public Sub TracageCadre()
         Dim Droite As Integer = Largeur + ZTC.Lead * InterColonne
         Dim Haut As Integer = CInt(HauteurMoinsDeuxTiers - DeuxBightMoinsUnTiers * InterRang)
-        Dim Cadre As New Pen(Color.Red, 2)
+        Dim Cadre As New Pen(Color.Red, EpaisseurCadre)
         Dim Grille As New Pen(Color.Gray, 1)
         Dim Rang0 As New Pen(Color.FromArgb(-404443), 4)
         Dim Cpt As Integer
@@ -39,7 +39,7 @@ Partial Public Class frmRKnot
     End Sub
 
     ''' <summary>
-    ''' Appelée par btnTH_Click après le tracé du petit noeud en noir sur blanc au zoom 1 : la zone
+    ''' Appelée par btnRKnot_Click après le tracé du petit noeud en noir sur blanc au zoom 1 : la zone
     ''' du cadre est copiée de MyBitMap, réduite à la taille de RKnotImage sans déformation et
     ''' affichée à la place des images d'exemple. Une zone invalide laisse l'image en place.
     ''' </summary>

@@ -3,7 +3,7 @@ Imports RKnot_Builder.RKnotBuilderGlobal
 
 Partial Public Class frmRKnot
 
-    Private Sub btnTH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRKnot.Click
+    Private Sub btnRKnot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRKnot.Click
         'TypeKnot 0 ou Modifie un RKnot ou construit un RKnot+ ou RKnot-
         'TypeKnot 1 construit un Rknot 
         'TypeKnot 2 Construction d'un RKnot en imposant l'image /2ieme ligne du Codbi
@@ -11,7 +11,7 @@ Partial Public Class frmRKnot
         '           on ne séléctionne une trame possible que parmi celle ayant pour 
         '           Clead et Cbight respectivement égaux à l'inverse de la racine de (Delta^2 - 1)
         '           Calcul du code knot ainsi obtenu
-        Dim index As Integer
+        Dim Erreur As Integer
         Dim C, J, i As Int64
 
         Initialisation(txtLead.Text, txtBight.Text)
@@ -59,19 +59,19 @@ Partial Public Class frmRKnot
                 ZTC.CodeHP1(C) = C Mod 2
             Next C
         ElseIf (ZTC.TypeKnot = 1) Then
-            ControleSaisieCodeHP1(index)
-            If index = 0 Then
+            ControleSaisieCodeHP1(Erreur)
+            If Erreur = 0 Then
                 ReDim ZTC.CodeHP1(ZTC.Lead - 1)
                 For J = 1 To ZTC.Lead - 1
-                    ' Mid is 1-based, so character J lands in element J. When index is 0,
+                    ' Mid is 1-based, so character J lands in element J. When Erreur is 0,
                     ' ControleSaisieCodeHP1 has already cut CodeHP1Chaine to exactly Lead - 1
                     ' digits.
                     ZTC.CodeHP1(J) = Val(Mid(ZTC.CodeHP1Chaine, J, 1))
                 Next J
             End If
         ElseIf (ZTC.TypeKnot = 2) Then
-            ControleSaisieCodeHP1(index)
-            If index = 0 Then
+            ControleSaisieCodeHP1(Erreur)
+            If Erreur = 0 Then
                 ReDim ZTC.CodeHP1(ZTC.Bight * 2)
                 For J = 1 To ZTC.Bight * 2
                     ZTC.CodeHP1(J) = Val(Mid(ZTC.CodeHP1Chaine, J, 1))
@@ -79,11 +79,11 @@ Partial Public Class frmRKnot
             Else
                 ' For TypeKnot 2 every failure, including an empty code (3), is reported with the
                 ' Erreur2 message.
-                index = 2
+                Erreur = 2
             End If
         End If
 
-        If index = 0 Then
+        If Erreur = 0 Then
 
             tabRKnot.TabPages(2).Text = ZTC.NomRKnot
 
@@ -109,7 +109,7 @@ Partial Public Class frmRKnot
             End If
             CalculTrame()
 
-            CalculTHK(index)
+            CalculTHK(Erreur)
 
             '_________________________________________________________________________
             'Affichage du Graphisme
@@ -150,20 +150,20 @@ Partial Public Class frmRKnot
                 Miniature()
                 ZTC.Zoom = SauveZoom
             Else
-                RKnotImage_Click(sender, e)
+                RKnotImage_MouseLeave(sender, e)
             End If
 
             ZTC.PasAPasFini = 1
             '_________________________________________________________________________
 
-            If index = 0 Then
+            If Erreur = 0 Then
                 lstResultat.Items(0).SubItems(0).Tag = "0"
                 BasculageEnEdition()
                 lstResultat.Columns(1).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
                 lstResultat.Columns(2).AutoResize(ColumnHeaderAutoResizeStyle.ColumnContent)
             End If
         Else
-            Select Case index
+            Select Case Erreur
                 Case 1
                     MsgBox(MessageRessource.GetString("Erreur1"), vbOKOnly + vbInformation, MessageRessource.GetString("Erreur0"))
                 Case 2
@@ -203,7 +203,7 @@ Partial Public Class frmRKnot
 
         CalculTableDesC()
 
-        CaculIndexNumber()
+        CalculIndexNumber()
 
         CalculRow()
 
@@ -434,8 +434,7 @@ Partial Public Class frmRKnot
             ' Extra digits are dropped. Fewer digits than longueur returns 1, and no 0/1 digit at
             ' all returns 3.
             ZTC.CodeHP1Chaine = Mid(Retour1, 1, longueur)
-            i = ZTC.CodeHP1Chaine.Length
-            If i = longueur Then
+            If ZTC.CodeHP1Chaine.Length = longueur Then
                 txtCodeHP1.Text = ZTC.CodeHP1Chaine
             Else
                 txtCodeHP1.Text = Retour1

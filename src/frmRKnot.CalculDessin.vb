@@ -15,20 +15,19 @@ Partial Public Class frmRKnot
     ''' Retour is appended to, so the caller's value ends up as a prefix.
     ''' </summary>
     Private Sub ValiditeMatrice(ByVal Chaine As String, ByRef Retour As String)
-        Dim Octet As String
+        Dim Caractere As String
         Dim IndicRang As Integer
         Dim i As Integer
-        Dim EspaceAFaire As String = " "
         ' Text that already starts as space, digit, space, digit is returned unchanged. Only these
         ' four characters are checked.
-        Octet = Mid$(Chaine, 1, 1)
-        If Octet = " " Then
-            Octet = Mid$(Chaine, 2, 1)
-            If InStr("01", Octet) Then
-                Octet = Mid$(Chaine, 3, 1)
-                If InStr(" ", Octet) Then
-                    Octet = Mid$(Chaine, 4, 1)
-                    If InStr("01", Octet) Then
+        Caractere = Mid$(Chaine, 1, 1)
+        If Caractere = " " Then
+            Caractere = Mid$(Chaine, 2, 1)
+            If InStr("01", Caractere) Then
+                Caractere = Mid$(Chaine, 3, 1)
+                If InStr(" ", Caractere) Then
+                    Caractere = Mid$(Chaine, 4, 1)
+                    If InStr("01", Caractere) Then
                         Retour = Chaine
                         Exit Sub
                     End If
@@ -40,14 +39,13 @@ Partial Public Class frmRKnot
         ' force a space before the next digit; any other character, space included, is dropped
         ' without effect. For example, "1,0" & vbLf & "01" becomes "1 0" & vbLf & "0 1".
         For i = 1 To Chaine.Length
-            Octet = Mid$(Chaine, i, 1)
-            Select Case Octet
+            Caractere = Mid$(Chaine, i, 1)
+            Select Case Caractere
                 Case "0", "1"
-                    EspaceAFaire = IIf(IndicRang, " ", "")
-                    Retour = Retour & EspaceAFaire & Octet
+                    Retour = Retour & IIf(IndicRang, " ", "") & Caractere
                     IndicRang = 1
                 Case vbLf, vbCr
-                    Retour = Retour & Octet
+                    Retour = Retour & Caractere
                     IndicRang = 0
                 Case "2", "3", "4", "5", "6", "7", "8", "9", "&", "#", "_", "@", "=", "+", "°", "-", "/", "\", ";", ":", ",", "§", "%", "*", "$", "|"
                     IndicRang = 1
@@ -101,21 +99,21 @@ Partial Public Class frmRKnot
         Dim Indexation As Integer
         Dim NombreInter As Integer
         Dim Cpt As Integer
-        Dim Eloignement() As Integer = {IIf(ZTD.X(0) < ZTD.X(1), -1, 1), IIf(ZTD.X(0) < ZTD.X(1), 1, -1)}
-        Dim NbrInter() As Integer = {IIf(ZTD.Y(0) < ZTD.Y(1), 1, -1), IIf(ZTD.Y(0) < ZTD.Y(1), -1, 1)}
+        Dim SigneColonne() As Integer = {IIf(ZTD.X(0) < ZTD.X(1), -1, 1), IIf(ZTD.X(0) < ZTD.X(1), 1, -1)}
+        Dim SigneLigne() As Integer = {IIf(ZTD.Y(0) < ZTD.Y(1), 1, -1), IIf(ZTD.Y(0) < ZTD.Y(1), -1, 1)}
         Dim Ligne(1) As Integer
         Dim Colonne(1) As Integer
         For Cpt = 0 To 1
             ' This is the same sign trick for rows. Y grows downward while rows grow upward, so
             ' the higher point is floored and the lower one ceiled, both toward the inside.
-            Ligne(Cpt) = NbrInter(Cpt) * Int(NbrInter(Cpt) * ((Hauteur - DeuxInterRangDiv3) - ZTD.Y(Cpt)) / InterRang)
+            Ligne(Cpt) = SigneLigne(Cpt) * Int(SigneLigne(Cpt) * ((Hauteur - DeuxInterRangDiv3) - ZTD.Y(Cpt)) / InterRang)
             Ligne(Cpt) = IIf(Ligne(Cpt) < 0, 0, Ligne(Cpt))
             ' Rows stay within 0 to 2*Bight-1 and columns within 1 to Lead-1.
             Ligne(Cpt) = IIf(Ligne(Cpt) > ((ZTC.Bight * 2) - 1), (ZTC.Bight * 2) - 1, Ligne(Cpt))
             ' Multiplying by the sign before and after Int rounds each point toward the other one,
             ' so only whole columns inside the dragged box count. With InterColonne 20, offsets 30
             ' and 95 give columns 2 and 4.
-            Colonne(Cpt) = Eloignement(Cpt) * Int((Eloignement(Cpt) * (ZTD.X(Cpt) - Largeur)) / InterColonne)
+            Colonne(Cpt) = SigneColonne(Cpt) * Int((SigneColonne(Cpt) * (ZTD.X(Cpt) - Largeur)) / InterColonne)
             Colonne(Cpt) = IIf(Colonne(Cpt) < 1, 1, Colonne(Cpt))
             Colonne(Cpt) = IIf(Colonne(Cpt) > ZTC.Lead - 1, ZTC.Lead - 1, Colonne(Cpt))
         Next Cpt
@@ -128,19 +126,18 @@ Partial Public Class frmRKnot
         ZTD.Colonne(0) = Colonne(Indexation Xor 1)
         ZTD.Colonne(1) = Colonne(Indexation Xor 0)
     End Sub
-    Public Sub CalculXYIad(ByVal A As Integer, ByRef B As Integer, ByRef C As Integer, ByRef D As Integer, ByRef E As Integer)
-        B = C
-        C = A
-        D = HauteurMoinsDeuxTiers + DeuxInterRangDiv3
-        E = HauteurMoinsDeuxTiers - DeuxBightMoinsUnTiers * InterRang
+    Public Sub CalculXYIad(ByVal XSuivant As Integer, ByRef XDebut As Integer, ByRef XFin As Integer, ByRef YBas As Integer, ByRef YHaut As Integer)
+        XDebut = XFin
+        XFin = XSuivant
+        YBas = HauteurMoinsDeuxTiers + DeuxInterRangDiv3
+        YHaut = HauteurMoinsDeuxTiers - DeuxBightMoinsUnTiers * InterRang
     End Sub
     Public Sub CoordonneesHP(ByVal FinirNoeud As Integer, ByVal Indic As Integer)
-        Dim IndicNoeud, CalculXY, Decalage As Integer
+        Dim IndicNoeud, CptTour As Integer
         Dim X1, Y1, Y2, NumeroTour As Integer
         Dim X2, X3, PoignéeX, PoignéeY As Integer
         ' This is the upper bound on wrap legs; for example, Lead 7 and Bight 3 give 3.
-        Dim CoorTri As Integer = CInt(Int(ZTC.Lead / ZTC.Bight) + 1)
-        Dim ImageComplete As Drawing.Font = New Drawing.Font("Courrier", 11, FontStyle.Bold)
+        Dim NbToursMax As Integer = CInt(Int(ZTC.Lead / ZTC.Bight) + 1)
         PoignéeX = 12
         PoignéeY = 10
         If (NumeroHP > 0) And Indic Then
@@ -180,7 +177,7 @@ Partial Public Class frmRKnot
                     ZTD.YCar(0) = PetitYDepart
                 End If
                 X2 = X1
-                For CalculXY = 1 To CoorTri
+                For CptTour = 1 To NbToursMax
                     X3 = CInt(X2 + (ZTC.Bight * 2 * InterColonne))
                     If X3 < (ZTC.Lead * InterColonne) Then
                         ' Each call moves the previous end X into X1 so that legs chain. It also
@@ -188,7 +185,7 @@ Partial Public Class frmRKnot
                         CalculXYIad(X3, X1, X2, Y2, Y1)
                         NouveauDessin.DrawLine(Trait, Largeur + X1, Y2, Largeur + X2, Y1)
                     End If
-                Next CalculXY
+                Next CptTour
                 X1 = X2
                 Y2 = CInt(HauteurMoinsDeuxTiers + DeuxInterRangDiv3)
                 PetitXArrivee = CInt(ZTC.Lead * InterColonne)
@@ -210,7 +207,7 @@ Partial Public Class frmRKnot
                 End If
                 ' When Bight <= Lead, the first leg is skipped and the loop below continues from
                 ' X2.
-                If ZTC.Bight <= ZTC.Lead Then GoTo JrmWafou
+                If ZTC.Bight <= ZTC.Lead Then GoTo TestTourSuivant
                 Y1 = CInt(HauteurMoinsDeuxTiers + DeuxInterRangDiv3)
                 PetitXArrivee = 0
                 GrandYArrivee = (NumeroHP * ZTC.Lead) Mod (ZTC.Bight * 2)
@@ -220,14 +217,14 @@ Partial Public Class frmRKnot
                     ZTD.XCar(NumeroHP) = PetitXArrivee
                     ZTD.YCar(NumeroHP) = PetitYArrivee
                 End If
-                GoTo JrmHashi
-LesBaigneurs:
+                GoTo FinPassage
+TourSuivant:
                 NumeroTour += 1
                 Y2 = CInt(HauteurMoinsDeuxTiers - (GrandYArrivee * InterRang))
                 X1 = X2
                 Y1 = CInt(HauteurMoinsDeuxTiers + DeuxInterRangDiv3)
                 ' Each leg moves 2*Bight columns to the left. The last one is clipped at X 0 and
-                ' ends on the pass's arrival row. The loop stops at X 0 or after CoorTri legs.
+                ' ends on the pass's arrival row. The loop stops at X 0 or after NbToursMax legs.
                 X2 = CInt(X1 - ((ZTC.Bight * 2) * InterColonne))
                 If X2 < 0 Then
                     X2 = 0
@@ -240,22 +237,19 @@ LesBaigneurs:
                     ZTD.XCar(NumeroHP) = X2
                     ZTD.YCar(NumeroHP) = Y2
                 End If
-JrmWafou:       If (X2 > 0) And (NumeroTour < CoorTri) Then GoTo LesBaigneurs
+TestTourSuivant: If (X2 > 0) And (NumeroTour < NbToursMax) Then GoTo TourSuivant
             End If
-JrmHashi:
+FinPassage:
         End If
         If Indic Then
             Try : GestionNumeroPin(1, NumeroHP) : Catch ex As Exception : End Try
         End If
-        ImageComplete.Dispose()
         ' Crossings are not redrawn in matrix mode or while the knot is incomplete.
         If ZTD.DessinMatrice Or ZTC.NoeudIncomplet Then Exit Sub
         ' The previous pass gets colour choice 0 and the current one 1, or both get 2 when
         ' finishing. The first pass has no crossings.
-        Decalage = IIf(FinirNoeud, 2, 0)
-        If NumeroHP > 2 Then CalculCroisement(NumeroHP - 1, Decalage)
-        Decalage = IIf(FinirNoeud, 2, 1)
-        If NumeroHP > 1 Then CalculCroisement(NumeroHP, Decalage)
+        If NumeroHP > 2 Then CalculCroisement(NumeroHP - 1, IIf(FinirNoeud, 2, 0))
+        If NumeroHP > 1 Then CalculCroisement(NumeroHP, IIf(FinirNoeud, 2, 1))
     End Sub
     Private Sub CréationItemMenu()
         ' Index 0 is unused. Indexes 1 to 6 are stroke widths, 7 to 15 crossing lengths and 16 to
@@ -309,10 +303,9 @@ JrmHashi:
         Dim PenTrait As Drawing.Pen
         Dim PetitY As Integer
         Dim Cpt As Integer
-        Dim boolSomme As Boolean
         If (e.X < ZTC.x2) And ((Hauteur - e.Y) + 4 < ZTC.y2) Then
             SourisY = CInt((Hauteur - DeuxInterRangDiv3 - e.Y) / InterRang)
-            SourisX = CInt(e.X - Largeur) / InterColonne
+            SourisX = (e.X - Largeur) / InterColonne
             If SourisY < 0 Then SourisY = 0
             DeltaTestX = SourisX Mod 2
             DeltaTestY = SourisY Mod 2
@@ -323,18 +316,17 @@ JrmHashi:
                 If ((DeltaTestX = 0) And (DeltaTestY = 0)) _
                 Or (DeltaTestX And DeltaTestY) Then
                     TestX = SourisX * InterColonne + Largeur
-                    TestY = CInt(Hauteur - (2 * InterRang / 3) - (SourisY / 2) * InterBight)
+                    TestY = CInt(Hauteur - DeuxInterRangDiv3 - (SourisY / 2) * InterBight)
                     PetitY = CInt(HauteurMoinsDeuxTiers - DeuxBightMoinsUnTiers * InterRang + 1)
                     ' 0.577 is about tan 30°, so each mark is a diagonal at 30 degrees. For
                     ' example, LongTrait 10 gives a rise of 6 pixels.
                     Altitude = CInt(LongTrait * 0.577)
                     PenGomme = New Pen(Color.FromArgb(Information.CouleurFond), Information.LargeurCroise * ZTC.Zoom)
                     PenTrait = New Pen(Color.FromArgb(Information.Couleur1Over), Information.LargeurCroise * ZTC.Zoom)
-                    boolSomme = True
                     ' With Shift, Control or Alt held alone, an empty crossing is treated as state
                     ' 1, so the first click draws the second diagonal directly.
-                    If (boolSomme = (sender.modifierkeys = Keys.Shift)) _
-                    OrElse (boolSomme = (sender.modifierkeys = Keys.Control)) OrElse (boolSomme = (sender.modifierkeys = Keys.Alt)) Then
+                    If (sender.modifierkeys = Keys.Shift) _
+                    OrElse (sender.modifierkeys = Keys.Control) OrElse (sender.modifierkeys = Keys.Alt) Then
                         ZTD.ToucheClavier = 0
                         If ZTC.ColumnRang(SourisX, SourisY) = 0 Then ZTC.ColumnRang(SourisX, SourisY) = 1
                     End If

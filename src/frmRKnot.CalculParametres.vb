@@ -50,7 +50,7 @@ Partial Public Class frmRKnot
     End Sub
 
     ' Renvoie C + 1 si la période C + 1 (DP 2C + 1 et 2C + 2) rencontre un croisement, 0 sinon.
-    ' La boucle de btnTH_Click part de C = 0 : la table des croisements n'est faite qu'alors.
+    ' La boucle de btnRKnot_Click part de C = 0 : la table des croisements n'est faite qu'alors.
     Public Function CalculC(ByVal Lead As Long, ByVal Bight As Long, ByVal C As Long) As Integer
         Dim DP As Integer
         If C = 0 Then CalculTableDesC()

@@ -57,7 +57,7 @@ Partial Public Class frmRKnot
 
     ' IndexNumber(r) = DP impair partant du rang r à gauche, IndexNumber(2B + r) = DP pair
     ' partant du rang r à droite, 0 sinon.
-    Public Sub CaculIndexNumber()
+    Public Sub CalculIndexNumber()
         Dim k As Integer
         ReDim ZTC.IndexNumber(ZTC.Bight * 4 - 1)
         For k = 1 To ZTC.Bight * 2

@@ -10,7 +10,7 @@ Partial Public Class frmRKnot
     Dim MessageRessource As ResourceManager
     Dim GestionThread As RKnotThread
     Dim Licence As RKnotSerial
-    ' Mémoire la hauteur du dessin 
+    ' Mémorise la hauteur du dessin 
     Dim Hauteur As Integer
     ' Mémorise le 2/3 de l'interrangée -1 s'il y a un quadrillage
     Dim DeuxInterRangDiv3 As Double
@@ -96,12 +96,12 @@ Partial Public Class frmRKnot
                 End If
             Next Irang
 
-            ' intialisation des autres zones
+            ' initialisation des autres zones
             txtEdition.Text = ""
             txtEditionHP.Text = ""
             txtEditionNomRKnot.Text = ""
 
-            'intialisation des variables après le croisement
+            'initialisation des variables après le croisement
             RaZtxtPin()
             ReInit()
         Catch ex As Exception
@@ -235,14 +235,14 @@ Partial Public Class frmRKnot
                     radRKnot4.Checked = True : radRKnot1_Click(radRKnot4, e)
             End Select
             ZTC.Zoom = 1
-            RKnotImage_Click(sender, e)
+            RKnotImage_MouseLeave(sender, e)
 
             ' Définition des zones de texte
             THToolTip.ToolTipTitle = MessageRessource.GetString("ToolTipTitle")
-            lstResultat.Font = New System.Drawing.Font(Information.FontLstResultat.Trim, CType(Information.Taille1, Single), CType(Information.Style1, System.Drawing.FontStyle))
-            txtEdition.Font = New System.Drawing.Font(Information.FonttxtEdition.Trim, CType(Information.Taille2, Single), CType(Information.Style2, System.Drawing.FontStyle))
-            txtResultat.Font = New System.Drawing.Font(Information.FonttxtResultat.Trim, CType(Information.Taille3, Single), CType(Information.Style3, System.Drawing.FontStyle))
-            lstRowCol.Font = New System.Drawing.Font(Information.FontlstRowCol, CType(Information.Taille4, Single), CType(Information.Style4, System.Drawing.FontStyle))
+            lstResultat.Font = New System.Drawing.Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))
+            txtEdition.Font = New System.Drawing.Font(Information.FonttxtEdition.Trim, Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
+            txtResultat.Font = New System.Drawing.Font(Information.FonttxtResultat.Trim, Information.Taille3, CType(Information.Style3, System.Drawing.FontStyle))
+            lstRowCol.Font = New System.Drawing.Font(Information.FontlstRowCol, Information.Taille4, CType(Information.Style4, System.Drawing.FontStyle))
 
             lstResultat.Columns(0).Width = Information.LargeurCol1
             lstResultat.Columns(1).Width = Information.LargeurCol2
@@ -275,7 +275,7 @@ Partial Public Class frmRKnot
 
     End Sub
 
-    Private Sub frmTH_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmRKnot_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         ' Met à jour la dimension de la zone edition
         txtEdition.Height = tabRKnot.Height - 110
@@ -359,7 +359,7 @@ Partial Public Class frmRKnot
             sender.tag = -1
             radRKnot1_Click(sender, e)
             sender.tag = k
-            btnTH_Click(sender, e)
+            btnRKnot_Click(sender, e)
             txtCodeHP1.Select()
             txtCodeHP1.SelectionStart = txtCodeHP1.Text.Length
 
@@ -427,7 +427,7 @@ Partial Public Class frmRKnot
         End If
 
         Try
-            ' intialisation des variables
+            ' initialisation des variables
             If ZTC.TypeKnot = 3 Then
                 Matrix = ZTC.TrameNiLR.Length
             Else
@@ -444,7 +444,7 @@ Partial Public Class frmRKnot
             ' traçage du cadre de saisie
             TracageCadre()
 
-            ' intialisation des variables avant le croisement
+            ' initialisation des variables avant le croisement
             ZTC.ColumnRang = New Byte((ZTC.Lead - 1), (2 * ZTC.Bight - 1)) {}
 
 

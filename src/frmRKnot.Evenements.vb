@@ -7,7 +7,7 @@ Partial Public Class frmRKnot
 
 #Region "Evènements Image"
 
-    Private Sub RKnotImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RKnotImage.MouseLeave
+    Private Sub RKnotImage_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RKnotImage.MouseLeave
         Try
             Select Case RKnotImage.Tag
                 Case 0 : RKnotImage.Image = My.Resources.Basketweave_14L_15B
@@ -187,7 +187,7 @@ Partial Public Class frmRKnot
                     Initialisation(txtLead.Text, txtBight.Text) : txtPGCD.Text = ZTC.ControlPGCD.ToString
                     If ZTC.ControlPGCD = 1 Then
                         e.KeyChar = Chr(Keys.Escape) : RaZ(1)
-                        If ZTC.TypeKnot = 0 Then btnTH_Click(sender, e) Else txtCodeHP1.Select()
+                        If ZTC.TypeKnot = 0 Then btnRKnot_Click(sender, e) Else txtCodeHP1.Select()
                     Else
                         MsgBox(MessageRessource.GetString("Erreur4"), MsgBoxStyle.Information, MessageRessource.GetString("Erreur0"))
                         e.KeyChar = Chr(0)
@@ -251,7 +251,7 @@ Partial Public Class frmRKnot
         If ZTC.Lead = 0 Then txtLead.Select() : Exit Sub
         If ZTC.Bight = 0 Then txtBight.Select() : Exit Sub
         Initialisation(txtLead.Text, txtBight.Text)
-        If ZTC.TypeKnot = 0 And txtCodeHP1.Visible Then btnTH_Click(sender, e) : txtBight.Select()
+        If ZTC.TypeKnot = 0 And txtCodeHP1.Visible Then btnRKnot_Click(sender, e) : txtBight.Select()
     End Sub
 
     Private Sub txtCodeHP1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodeHP1.KeyPress
@@ -261,7 +261,7 @@ Partial Public Class frmRKnot
                 If e.KeyChar = Chr(Keys.Enter) Then
                     e.KeyChar = Chr(Keys.Escape)
                     If ZTC.TypeKnot = 1 Or ZTC.TypeKnot = 2 Then
-                        btnTH_Click(sender, e) : txtCodeHP1.SelectionStart = txtCodeHP1.Text.Length
+                        btnRKnot_Click(sender, e) : txtCodeHP1.SelectionStart = txtCodeHP1.Text.Length
                     End If
                 End If
             Else : e.KeyChar = Chr(0)

@@ -61,7 +61,7 @@ Partial Public Class frmRKnot
                             txtCodeHP1.Text &= CodeHP.Trim
                         Next
                         ZTC.NoeudIncomplet = 0
-                        btnTH_Click(sender, e)
+                        btnRKnot_Click(sender, e)
                         NoeudFiniToolStripMenuItem_Click(sender, e)
                     End If
                 Case 2
@@ -86,7 +86,7 @@ Partial Public Class frmRKnot
                             txtCodeHP1.Text &= CodeHP.Trim
                         Next
                         ZTC.NoeudIncomplet = 0
-                        btnTH_Click(sender, e)
+                        btnRKnot_Click(sender, e)
                         NoeudFiniToolStripMenuItem_Click(sender, e)
                     End If
                 Case 3
@@ -110,7 +110,7 @@ Partial Public Class frmRKnot
                     Next
                     If ValeurInit = (ZTC.Lead - 1) * ZTC.Bight Then
                         ZTC.NoeudIncomplet = 0
-                        btnTH_Click(sender, e)
+                        btnRKnot_Click(sender, e)
                         NoeudFiniToolStripMenuItem_Click(sender, e)
                     End If
             End Select
@@ -131,7 +131,7 @@ Partial Public Class frmRKnot
         End If
     End Sub
 
-    Private Sub btnDessin_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox.MouseDown
+    Private Sub PictureBox_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Warning.Clear()
             PictureBox.Select()

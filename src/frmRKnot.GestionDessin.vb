@@ -12,26 +12,26 @@ Partial Public Class frmRKnot
     ''' </summary>
     Private Sub EffacementChecked(ByVal Index As Integer)
 
-        Dim NumeroItem As ToolStripMenuItem
+        Dim MenuParent As ToolStripMenuItem
         Dim MonMenuLocal As ToolStripMenuItem
         Dim CptLocal As Integer
         Select Case Index
             Case 1
-                NumeroItem = EpaisseurTrait
+                MenuParent = EpaisseurTrait
                 For CptLocal = 0 To 5
-                    MonMenuLocal = NumeroItem.DropDownItems.Item(CptLocal)
+                    MonMenuLocal = MenuParent.DropDownItems.Item(CptLocal)
                     MonMenuLocal.Checked = False
                 Next
             Case 2
-                NumeroItem = LongueurCroisement
+                MenuParent = LongueurCroisement
                 For CptLocal = 0 To 8
-                    MonMenuLocal = NumeroItem.DropDownItems.Item(CptLocal)
+                    MonMenuLocal = MenuParent.DropDownItems.Item(CptLocal)
                     MonMenuLocal.Checked = False
                 Next
             Case 3
-                NumeroItem = EpaisseurCroisement
+                MenuParent = EpaisseurCroisement
                 For CptLocal = 0 To 10
-                    MonMenuLocal = NumeroItem.DropDownItems.Item(CptLocal)
+                    MonMenuLocal = MenuParent.DropDownItems.Item(CptLocal)
                     MonMenuLocal.Checked = False
                 Next
             Case 4
@@ -40,8 +40,8 @@ Partial Public Class frmRKnot
     End Sub
     Public Sub FaireUneSauvegarde()
 
-        Dim Cran As Integer
-        Dim CranBis As Integer
+        Dim CranLead As Integer
+        Dim CranBight As Integer
         Dim Rang As Integer
         Dim Contenu As String
         Dim NumFic As Integer
@@ -71,9 +71,9 @@ Partial Public Class frmRKnot
             ' to Lead - 1; column 0 is never written. For example, Lead 5 and Bight 3 give 6 lines
             ' of 4 tokens after the header. Stored values 0 and 1 both write " 0", and 2 writes "
             ' 1".
-            For CranBis = 0 To ZTC.Bight * 2 - 1
-                For Cran = 1 To ZTC.Lead - 1
-                    Select Case ZTC.ColumnRang(Cran, CranBis)
+            For CranBight = 0 To ZTC.Bight * 2 - 1
+                For CranLead = 1 To ZTC.Lead - 1
+                    Select Case ZTC.ColumnRang(CranLead, CranBight)
                         Case 0, 1
                             ValeurAAjouter = " 0" 'Over
                         Case 2
@@ -82,7 +82,7 @@ Partial Public Class frmRKnot
                     End Select
                     Contenu &= ValeurAAjouter
                 Next
-                Contenu = Contenu.ToString & vbCrLf ' Insérer une valeur dans la variable.
+                Contenu &= vbCrLf ' Insérer une valeur dans la variable.
 
             Next
 
@@ -130,7 +130,7 @@ Partial Public Class frmRKnot
         Dim PolicePinsCouleurFond As SolidBrush
         Dim DeplacementNumPinx As Integer
         Dim DeplacementNumPiny As Integer
-        Dim Trait As Pen
+        Dim TraitRang0 As Pen
 
         MonStyleLocal = New Font("Courrier", 11, FontStyle.Bold)
         DeplacementNumPinx = 12
@@ -143,8 +143,8 @@ Partial Public Class frmRKnot
                 NouveauDessin.DrawString(ZTC.Pins(ZTD.NumPinD).ToString, MonStyleLocal, PolicePinsCouleurFond, Largeur + ZTD.XCar(Rang - 1) + DeplacementNumPinx, ZTD.YCar(Rang - 1) - DeplacementNumPiny)
 
                 If Rang = 1 Then
-                    Trait = New Pen(Color.FromArgb(-404443), 4.0)
-                    NouveauDessin.DrawLine(Trait, Largeur, HauteurMoinsDeuxTiers, Largeur + ZTC.Lead * InterColonne, HauteurMoinsDeuxTiers)
+                    TraitRang0 = New Pen(Color.FromArgb(-404443), 4.0)
+                    NouveauDessin.DrawLine(TraitRang0, Largeur, HauteurMoinsDeuxTiers, Largeur + ZTC.Lead * InterColonne, HauteurMoinsDeuxTiers)
                 End If
 
             Case 1
@@ -164,20 +164,20 @@ Partial Public Class frmRKnot
             Case 3
                 NouveauDessin.DrawString(ZTC.Pins(ZTD.NumPinD).ToString, MonStyleLocal, Brushes.Red, Largeur + ZTD.XCar(Rang - 1) + DeplacementNumPinx, ZTD.YCar(Rang - 1) - DeplacementNumPiny)
                 If Rang = 1 Then
-                    Trait = New Pen(Color.FromArgb(-404443), 4.0)
-                    NouveauDessin.DrawLine(Trait, Largeur, HauteurMoinsDeuxTiers, Largeur + ZTC.Lead * InterColonne, HauteurMoinsDeuxTiers)
+                    TraitRang0 = New Pen(Color.FromArgb(-404443), 4.0)
+                    NouveauDessin.DrawLine(TraitRang0, Largeur, HauteurMoinsDeuxTiers, Largeur + ZTC.Lead * InterColonne, HauteurMoinsDeuxTiers)
 
                 End If
 
         End Select
         MonStyleLocal.Dispose() : PolicePinsCouleurFond.Dispose()
-        If Trait IsNot Nothing Then Trait.Dispose()
+        If TraitRang0 IsNot Nothing Then TraitRang0.Dispose()
 
     End Sub
 
     Public Sub Gomme(ByVal x As Integer)
         Dim Y As Integer
-        Dim flePapier As Pen
+        Dim Cadre As Pen
         Dim GommeFausseCouleur As Pen
 
         ' Y is the top border. With HauteurMoinsDeuxTiers 392, Bight 3 and InterRang 12, Y = 392 -
@@ -186,12 +186,12 @@ Partial Public Class frmRKnot
 
         ' The red border is redrawn 2 px beyond each end of the stroke, then a 4 px background
         ' band 3 px above it clears what the stroke drew past the frame.
-        flePapier = New Pen(Color.Red, 2)
-        NouveauDessin.DrawLine(flePapier, x - LongTrait - 2, Y, x + LongTrait + 2, Y)
+        Cadre = New Pen(Color.Red, EpaisseurCadre)
+        NouveauDessin.DrawLine(Cadre, x - LongTrait - 2, Y, x + LongTrait + 2, Y)
 
         GommeFausseCouleur = New Pen(Color.FromArgb(Information.CouleurFond), 4)
         NouveauDessin.DrawLine(GommeFausseCouleur, x - LongTrait - 1, Y - 3, x + LongTrait + 1, Y - 3)
-        flePapier.Dispose() : GommeFausseCouleur.Dispose()
+        Cadre.Dispose() : GommeFausseCouleur.Dispose()
 
     End Sub
     Public Sub PassageEnDessinLibre()
@@ -223,7 +223,6 @@ Partial Public Class frmRKnot
     End Sub
     Public Sub RedessineLeNoeud(ByVal Indic As Integer)
 
-        Dim HPIndic As Integer
         Dim CptBight As Integer
         Dim CptLead As Integer
         Dim ValCptLeadCptBight As Integer
@@ -289,9 +288,8 @@ Partial Public Class frmRKnot
                         CoordonneesHP(Indic, 0)
                     End If
                 Next CptBoucle
-                HPIndic = CInt(IIf(Indic <> 0, 2, 0))
                 If NumeroHP > 1 Then
-                    CalculCroisement(NumeroHP, HPIndic)
+                    CalculCroisement(NumeroHP, IIf(Indic <> 0, 2, 0))
                 End If
             Catch erreur
                 GestionErreur(erreur)
@@ -316,7 +314,7 @@ Partial Public Class frmRKnot
         GrandYArrivee = 0
         GrandYDepart = 0
 
-        DeuxInterRangDiv3 = CDbl(2 * CDbl(InterRang) / 3)
+        DeuxInterRangDiv3 = 2 * InterRang / 3
         ' For example, a PictureBox height of 402 and InterRang 12 give Hauteur 400,
         ' DeuxInterRangDiv3 8 and HauteurMoinsDeuxTiers 392, the line of rank 0.
         Hauteur = PictureBox.Height - 2
@@ -334,15 +332,15 @@ Partial Public Class frmRKnot
     End Sub
     Public Sub RemplissageZone(ByVal Sens As Integer)
 
-        Dim CtoleadD As Integer
+        Dim CranLead As Integer
         Dim CranBight As Integer
 
         ' A Colonne(0) of 0 means no zone is selected. Ranges are inclusive and must run from low
         ' to high, or the loops do nothing.
         If ZTD.Colonne(0) = 0 Then Exit Sub
         For CranBight = ZTD.Rang(0) To ZTD.Rang(1)
-            For CtoleadD = ZTD.Colonne(0) To ZTD.Colonne(1)
-                TracageCroisementDessin(CtoleadD, CranBight, Sens, 0)
+            For CranLead = ZTD.Colonne(0) To ZTD.Colonne(1)
+                TracageCroisementDessin(CranLead, CranBight, Sens, 0)
             Next
         Next
         ' A fill adds 10 to CptPourSauvegarde whatever the zone size.
@@ -353,7 +351,7 @@ Partial Public Class frmRKnot
 
         Dim AbscisseHP As Integer
         Dim OrdonneeHP As Integer
-        Dim XCor As Integer
+        Dim PariteHP As Integer
         Dim YCor As Integer
         Dim CarreHP As Integer
         Dim CarreY As Integer
@@ -365,12 +363,12 @@ Partial Public Class frmRKnot
         ' Since InterBight is 2 × InterRang, this equals HauteurMoinsDeuxTiers - Rang × InterRang,
         ' and / keeps the halves. For example, Hauteur 400, InterRang 12 and Rang 3 give 400 - 8 -
         ' 36 = 356.
-        OrdonneeHP = CInt(Hauteur - 2 * InterRang / 3 - Rang / 2 * InterBight)
+        OrdonneeHP = CInt(Hauteur - DeuxInterRangDiv3 - Rang / 2 * InterBight)
         CarreHP = Colonne Mod 2
         CarreY = Rang Mod 2
-        ' XCor picks which pen each diagonal uses; for the same RangHP the two diagonals use
+        ' PariteHP picks which pen each diagonal uses; for the same RangHP the two diagonals use
         ' opposite pens.
-        XCor = RangHP Mod 2 ' on peut avoir RangHP = valeurs 2 ou 3
+        PariteHP = RangHP Mod 2 ' on peut avoir RangHP = valeurs 2 ou 3
         CroisementLR = 2
         ' 0.577 is tan 30°, giving a 30° stroke; LongTrait 10 gives YCor 6.
         YCor = CInt(LongTrait * 0.577)
@@ -450,7 +448,7 @@ Partial Public Class frmRKnot
         Select Case CroisementLR
 
             Case 0
-                If XCor Then
+                If PariteHP Then
                     NouveauDessin.DrawLine(CroiseOver, AbscisseHP - LongTrait, OrdonneeHP + YCor, AbscisseHP + LongTrait, OrdonneeHP - YCor)
                 Else
                     NouveauDessin.DrawLine(CroiseUnder, AbscisseHP - LongTrait, OrdonneeHP + YCor, AbscisseHP + LongTrait, OrdonneeHP - YCor)
@@ -458,7 +456,7 @@ Partial Public Class frmRKnot
 
             Case 1
 
-                If XCor Then
+                If PariteHP Then
                     NouveauDessin.DrawLine(CroiseUnder, AbscisseHP - LongTrait, OrdonneeHP - YCor, AbscisseHP + LongTrait, OrdonneeHP + YCor)
                 Else
                     NouveauDessin.DrawLine(CroiseOver, AbscisseHP - LongTrait, OrdonneeHP - YCor, AbscisseHP + LongTrait, OrdonneeHP + YCor)
@@ -466,7 +464,7 @@ Partial Public Class frmRKnot
         End Select
 
     End Sub
-    Public Sub TracageCroisementDessin(ByVal Colonne As Integer, ByVal Rang As Integer, ByVal TypeCroisement As Integer, ByVal Zoom As Integer)
+    Public Sub TracageCroisementDessin(ByVal Colonne As Integer, ByVal Rang As Integer, ByVal TypeCroisement As Integer, ByVal SansEnregistrement As Integer)
 
         Dim AbscisseHP As Integer
         Dim OrdonneeHP As Integer
@@ -478,7 +476,7 @@ Partial Public Class frmRKnot
         Dim GommeFausseCouleur As Pen
         Dim CroiseOverLocal As Pen
         AbscisseHP = Colonne * InterColonne + Largeur
-        OrdonneeHP = CInt(Hauteur - 2 * InterRang / 3 - Rang / 2 * InterBight)
+        OrdonneeHP = CInt(Hauteur - DeuxInterRangDiv3 - Rang / 2 * InterBight)
         CarreHP = Colonne Mod 2
         CarreY = Rang Mod 2
 
@@ -511,10 +509,10 @@ Partial Public Class frmRKnot
                     Gomme(AbscisseHP)
                 End If
                 NouveauDessin.DrawLine(CroiseOverLocal, AbscisseHP - GrandX, OrdonneeHP - GrandY, AbscisseHP + GrandX, OrdonneeHP + GrandY)
-                ' Nothing is recorded when Zoom is non-zero, so a pure redraw leaves ColumnRang as
-                ' is. The value 2 here and 1 below must match the stroke directions in
+                ' Nothing is recorded when SansEnregistrement is non-zero, so a pure redraw leaves
+                ' ColumnRang as is. The value 2 here and 1 below must match the stroke directions in
                 ' TracageCroisementZoom and in case 5.
-                If Zoom = 0 Then ZTC.ColumnRang(Colonne, Rang) = 2
+                If SansEnregistrement = 0 Then ZTC.ColumnRang(Colonne, Rang) = 2
 
             Case 0, 2
                 NouveauDessin.DrawLine(GommeFausseCouleur, AbscisseHP - GrandX, OrdonneeHP - GrandY, AbscisseHP + GrandX, OrdonneeHP + GrandY)
@@ -524,7 +522,7 @@ Partial Public Class frmRKnot
                     Gomme(AbscisseHP)
                 End If
                 NouveauDessin.DrawLine(CroiseOverLocal, AbscisseHP - GrandX, OrdonneeHP + GrandY, AbscisseHP + GrandX, OrdonneeHP - GrandY)
-                If Zoom = 0 Then ZTC.ColumnRang(Colonne, Rang) = 1
+                If SansEnregistrement = 0 Then ZTC.ColumnRang(Colonne, Rang) = 1
 
             Case 5 ' utilisé par la sauvegarde
 
@@ -557,7 +555,7 @@ Partial Public Class frmRKnot
         Dim CroiseOverLocal As Pen
 
         AbscisseHP = Colonne * InterColonne + Largeur
-        OrdonneeHP = CInt(Hauteur - 2 * InterRang / 3 - Rang / 2 * InterBight)
+        OrdonneeHP = CInt(Hauteur - DeuxInterRangDiv3 - Rang / 2 * InterBight)
         CarreHP = Colonne Mod 2
         CarreY = Rang Mod 2
 
@@ -580,7 +578,7 @@ Partial Public Class frmRKnot
     End Sub
 #End Region
 
-#Region "Bongration du dessin"
+#Region "Racines et élargissements"
     Private Sub btnRacine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRacineTypeI.Click, btnRacineTypeII.Click, btnEnlargGauche.Click, btnEnlargDroite.Click
 
         ' Tag is read late-bound: 0 and 1 copy the root presets, 2 the right enlargement and 3 the
@@ -609,7 +607,7 @@ Partial Public Class frmRKnot
         ' the value is shown.
         If ZTC.ControlPGCD = 1 Then
             RaZ(1)
-            btnTH_Click(btnRKnot, e)
+            btnRKnot_Click(btnRKnot, e)
             lblBight.Select()
 
         End If

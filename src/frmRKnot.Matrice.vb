@@ -232,7 +232,7 @@ Partial Public Class frmRKnot
             txtCodeHP1.Text += CodeHP1(ZtRowCol).Replace("2", "-") & ControlChars.CrLf
         Next
         tabRKnot.SelectTab(0)
-        Call btnTH_Click(sender, e) '--- Affichage
+        Call btnRKnot_Click(sender, e) '--- Affichage
     End Sub
 
     Private Sub CopierToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopierToolStripMenuItem.Click

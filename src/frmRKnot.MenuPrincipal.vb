@@ -364,7 +364,7 @@ Partial Public Class frmRKnot
                         End If
                         NumeroHP = 0
                     End If
-                    btnTH_Click(sender, e)
+                    btnRKnot_Click(sender, e)
                     Exit Sub
                 End If
             End If

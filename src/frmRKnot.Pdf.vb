@@ -5,7 +5,7 @@ Imports FonctionDiversC
 Partial Public Class frmRKnot
 
     Private Noeud As Bitmap
-    Private Delegate Sub Affichage(ByVal A As String, ByVal Indic As Integer)
+    Private Delegate Sub Affichage(ByVal Info As String, ByVal Indic As Integer)
 
     ''' <summary>
     ''' Document properties and page format are set before PDFBeginDoc, and everything after it
@@ -60,12 +60,12 @@ Partial Public Class frmRKnot
     ''' headers. On return PosY is 54, the first data row.
     ''' </summary>
     Public Sub SautPagePdf(ByVal wsPDF As cPDF, ByVal CopyRight As String, ByRef PosY As Integer, ByVal PosX1 As Integer, ByVal PosX2 As Integer, ByVal PosX3 As Integer)
-        Dim Noeud As Bitmap
+        Dim Logo As Bitmap
 
         With wsPDF
 
             ' Chargez le logo
-            Noeud = My.Resources.LogoIxvetia
+            Logo = My.Resources.LogoIxvetia
 
             ' initialisation des parametres du rapport page 2
             .PDFTextColor = System.Drawing.Color.DarkBlue
@@ -85,7 +85,7 @@ Partial Public Class frmRKnot
             ' insertion du nouveau Logo
             .PDFEndPage()
             .PDFNewPage()
-            .PDFImage(Noeud, 70, 140, 100, 100, Nothing)
+            .PDFImage(Logo, 70, 140, 100, 100, Nothing)
             PosY = 40
             ' insertion des entetes
             .PDFTextColor = System.Drawing.Color.DarkBlue

@@ -2,8 +2,8 @@ Imports FonctionDiversC
 Imports RKnot_Builder.RKnotBuilderGlobal
 
 ''' <summary>
-''' Cadre du dessin, miniature, saisie au clavier, enregistrement (issue 7), FonctionC (issue 5), zoom gardé
-''' après la miniature et pas à pas du type 3 (issue 13).
+''' Cadre du dessin, miniature, saisie au clavier, enregistrement, FonctionC, zoom gardé après la
+''' miniature et pas à pas du type 3.
 ''' </summary>
 Public Class DrawingTests
 

@@ -1,7 +1,7 @@
 Imports RKnot_Builder.RKnotBuilderGlobal
 
 ''' <summary>
-''' Onglets des résultats (issue 14) : l'en-tête de la liste, l'onglet refusé quand Lead et Bight ne
+''' Onglets des résultats : l'en-tête de la liste, l'onglet refusé quand Lead et Bight ne
 ''' sont pas premiers entre eux, et la première inversion du texte des Données.
 ''' </summary>
 Public Class ResultsTests
