@@ -79,17 +79,17 @@ Partial Public Class frmRKnot
     Private Sub Taille1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Taille30.Click
         Dim TabtrangLarg() As Integer = {0, 1, 2, 3, 4, 5, 6, 4, 5, 6, 7, 8, 9, 10, 11, 13, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12}
         Try
-            Dim VarTemporaire = (sender.tag)
-            If VarTemporaire >= 1 AndAlso VarTemporaire <= 6 Then
+            Dim ValTag = sender.tag
+            If ValTag >= 1 AndAlso ValTag <= 6 Then
                 EffacementChecked(1) : Information.LargeurTrait = TabtrangLarg(sender.tag)
                 sender.checked = True
-            ElseIf VarTemporaire >= 7 AndAlso VarTemporaire <= 15 Then
+            ElseIf ValTag >= 7 AndAlso ValTag <= 15 Then
                 EffacementChecked(2) : Information.LongCroise = TabtrangLarg(sender.tag)
                 sender.checked = True
-            ElseIf VarTemporaire >= 16 AndAlso VarTemporaire <= 26 Then
+            ElseIf ValTag >= 16 AndAlso ValTag <= 26 Then
                 EffacementChecked(3) : Information.LargeurCroise = TabtrangLarg(sender.tag) : Croise.Width = TabtrangLarg(sender.tag) : Croise.Width *= ZTC.Zoom
                 sender.checked = True
-            ElseIf VarTemporaire = 30 Then 'Valeurs par défaut
+            ElseIf ValTag = 30 Then 'Valeurs par défaut
                 For M As Integer = 1 To 3
                     EffacementChecked(M)
                 Next

@@ -9,7 +9,7 @@ Partial Public Class frmRKnot
             ' and not kept from an earlier zoom.
             LongTrait = LongTrait * ZTC.Zoom
             ZTC.PasAPasFini = 1
-            '--- affichage sur laboutique   
+            '--- affichage dans txtHPDessin
             If ZTD.RetourArriere Then Me.txtHPDessin.Text = ZTD.RetourArriere.ToString
             ' Steps back one crossing per click and stops at 0, so extra clicks at the first
             ' crossing stay there.
