@@ -15,12 +15,11 @@ Partial Public Class frmRKnot
 
         Dim index As Integer = Cont2.Panel2.Controls.IndexOf(CType(sender, Control))
         Dim k As Integer
-        Dim Camp As String = ""
+        Dim Champ As String = ""
         Dim NumeroPoint As Integer
-        Dim uneCode As Char = e.KeyChar
         Dim i As Integer
 
-        Select Case uneCode
+        Select Case e.KeyChar
 
             Case "0"c, "1"c
 
@@ -51,11 +50,11 @@ Partial Public Class frmRKnot
                     ' k alternates with both row and column, like a checkerboard: k = 1 gives a
                     ' red locked cell, k = 0 a pale editable one.
                     k = (NumeroPoint + i) Mod 2
-                    Camp = Cont2.Panel2.Controls.Item(i).Text
-                    lstRowCol.Items(NumeroPoint).SubItems(i + 1).Text = Camp
+                    Champ = Cont2.Panel2.Controls.Item(i).Text
+                    lstRowCol.Items(NumeroPoint).SubItems(i + 1).Text = Champ
                     ' An empty cell is saved as " - ", so cells "1", "", "0" give "1 - 0".
-                    If Camp = "" Then Camp = " - "
-                    ZTC.SauvMatrice(NumeroPoint) = ZTC.SauvMatrice(NumeroPoint) & Camp
+                    If Champ = "" Then Champ = " - "
+                    ZTC.SauvMatrice(NumeroPoint) = ZTC.SauvMatrice(NumeroPoint) & Champ
 
                     Cont2.Panel2.Controls.Item(i).Text = ""
                     ' couleur
