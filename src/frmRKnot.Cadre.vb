@@ -60,7 +60,7 @@ Partial Public Class frmRKnot
     End Sub
 
     ''' <summary>
-    ''' Enregistre le noeud calculé dans un fichier .Rkb que OuvrirToolMenuItem_Click relit :
+    ''' Enregistre le noeud calculé dans un fichier .Rkb que OuvrirToolStripMenuItem_Click relit :
     ''' "Lead Bight Type", puis le code pour les types 1 et 2 ou les 2 × Bight lignes de CodeHP1
     ''' ("-" pour 2) pour le type 3. Sans noeud calculé, rien n'est écrit.
     ''' </summary>

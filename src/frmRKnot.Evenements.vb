@@ -77,17 +77,17 @@ Partial Public Class frmRKnot
     End Sub
 
     Private Sub Taille1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Taille30.Click
-        Dim TabtrangLarg() As Integer = {0, 1, 2, 3, 4, 5, 6, 4, 5, 6, 7, 8, 9, 10, 11, 13, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12}
+        Dim TabTailles() As Integer = {0, 1, 2, 3, 4, 5, 6, 4, 5, 6, 7, 8, 9, 10, 11, 13, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12}
         Try
             Dim ValTag = sender.tag
             If ValTag >= 1 AndAlso ValTag <= 6 Then
-                EffacementChecked(1) : Information.LargeurTrait = TabtrangLarg(sender.tag)
+                EffacementChecked(1) : Information.LargeurTrait = TabTailles(sender.tag)
                 sender.checked = True
             ElseIf ValTag >= 7 AndAlso ValTag <= 15 Then
-                EffacementChecked(2) : Information.LongCroise = TabtrangLarg(sender.tag)
+                EffacementChecked(2) : Information.LongCroise = TabTailles(sender.tag)
                 sender.checked = True
             ElseIf ValTag >= 16 AndAlso ValTag <= 26 Then
-                EffacementChecked(3) : Information.LargeurCroise = TabtrangLarg(sender.tag) : Croise.Width = TabtrangLarg(sender.tag) : Croise.Width *= ZTC.Zoom
+                EffacementChecked(3) : Information.LargeurCroise = TabTailles(sender.tag) : Croise.Width = TabTailles(sender.tag) : Croise.Width *= ZTC.Zoom
                 sender.checked = True
             ElseIf ValTag = 30 Then 'Valeurs par défaut
                 For M As Integer = 1 To 3

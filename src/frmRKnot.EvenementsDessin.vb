@@ -15,14 +15,14 @@ Partial Public Class frmRKnot
             Warning.SetError(lblWarning, MessageRessource.GetString("Message44"))
             Exit Sub
         End If
-        Dim Indic, Indice As Integer
+        Dim Rang, Indice As Integer
         ' This flag switches modes. True means matrix drawing is leaving for the step-by-step
         ' pass; False means going back to free drawing.
         If ZTD.DessinMatrice = True Then
             ZTD.DessinMatrice = False
             Dim CodeHP As String
             Dim i, j, c1 As Integer
-            Dim c, ValeurInit As Integer
+            Dim c, NbCasesRemplies As Integer
             OutilsDessin.Visible = True
             OutilsDessinLibre.Visible = False
             tabDessin.Text = OutilsDessin.Text & " : " & ZTC.NomRKnot & " - " _
@@ -31,9 +31,9 @@ Partial Public Class frmRKnot
             ' The backup is written first, then the rank moves on, so the slots form a ring. With
             ' MaxSauvegarde 10, rank 9 becomes 0 and the oldest slot is reused.
             FaireUneSauvegarde()
-            Indic = Information.RangSauvegarde
-            Indic = (Indic + 1) Mod Information.MaxSauvegarde
-            Information.RangSauvegarde = Indic
+            Rang = Information.RangSauvegarde
+            Rang = (Rang + 1) Mod Information.MaxSauvegarde
+            Information.RangSauvegarde = Rang
             Licence.SerialSauve()
             txtCodeHP1.Text = ""
             Select Case ZTC.TypeKnot
@@ -90,15 +90,15 @@ Partial Public Class frmRKnot
                         NoeudFiniToolStripMenuItem_Click(sender, e)
                     End If
                 Case 3
-                    ReDim CodeHP1(CType(ZTC.Bight * 2 - 1, Integer))
+                    ReDim CodeHP1(ZTC.Bight * 2 - 1)
                     txtCodeHP1.Text = ""
                     For i = 0 To CodeHP1.Length - 1
                         For j = 1 To ZTC.Lead - 1
                             If ZTC.ColumnRang(j, i) <> 0 Then
                                 CodeHP = IIf(ZTC.ColumnRang(j, i) = 1, "1 ", "0 ")
-                                ' ValeurInit starts at 0 and counts the set cells. Completion
+                                ' NbCasesRemplies starts at 0 and counts the set cells. Completion
                                 ' needs (Lead-1)*Bight of them, half the grid.
-                                ValeurInit += 1
+                                NbCasesRemplies += 1
                             Else
                                 ' 2 marks an empty cell. It is shown as "-" in the text box.
                                 CodeHP = "2 "
@@ -108,7 +108,7 @@ Partial Public Class frmRKnot
                         CodeHP1(i) = CodeHP1(i).Trim
                         txtCodeHP1.Text &= CodeHP1(i).Replace("2", "-") & vbNewLine
                     Next
-                    If ValeurInit = (ZTC.Lead - 1) * ZTC.Bight Then
+                    If NbCasesRemplies = (ZTC.Lead - 1) * ZTC.Bight Then
                         ZTC.NoeudIncomplet = 0
                         btnRKnot_Click(sender, e)
                         NoeudFiniToolStripMenuItem_Click(sender, e)
@@ -197,25 +197,25 @@ Partial Public Class frmRKnot
         Warning.Clear()
     End Sub
     Private Sub PictureBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox.MouseMove
-        Dim AncienLargeur, AncienneHauteur As Integer
+        Dim AncienneLargeur, AncienneHauteur As Integer
         ' Sous Mono, la molette va au contrôle qui a le focus : le dessin le prend sous la souris.
         PictureBox.Select()
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The old size is taken before point 1 moves, so the second call below can erase the
             ' previous frame.
-            AncienLargeur = ZTD.X(1) - ZTD.X(0) : AncienneHauteur = ZTD.Y(1) - ZTD.Y(0)
+            AncienneLargeur = ZTD.X(1) - ZTD.X(0) : AncienneHauteur = ZTD.Y(1) - ZTD.Y(0)
             ZTD.X(1) = e.X
             ZTD.Y(1) = e.Y
-            'DESSIN DU RECTANGLE SUIVANT LES MOUVEMENTS DE LA SOURIS: VERSION1
+            'DESSIN DU RECTANGLE SUIVANT LES MOUVEMENTS DE LA SOURIS
             ControlPaint.DrawReversibleFrame(PictureBox.RectangleToScreen( _
                                                 New Rectangle(ZTD.X(0), ZTD.Y(0), _
                                                                 ZTD.X(1) - ZTD.X(0), _
                                                                 ZTD.Y(1) - ZTD.Y(0))), _
                                                 PictureBox.BackColor, FrameStyle.Dashed)
-            'SUPPRESSION DE L'ANCIEN RECTANGLE: VERSION2
+            'SUPPRESSION DE L'ANCIEN RECTANGLE
             ControlPaint.DrawReversibleFrame(PictureBox.RectangleToScreen( _
                                               New Rectangle(ZTD.X(0), ZTD.Y(0), _
-                                                            AncienLargeur, AncienneHauteur)), _
+                                                            AncienneLargeur, AncienneHauteur)), _
                                             PictureBox.BackColor, FrameStyle.Dashed)
         End If
     End Sub

@@ -185,7 +185,7 @@ Partial Public Class frmRKnot
                     Next Col
                 Next i
             End If
-            '--- Creation des controles tpx 
+            '--- Creation des controles txt
             lstRowCol.Columns(0).Width = Cont3.Panel1.Width
             Dim Xcb As Integer = 1
             ' One entry box per cell column; the x step of width + 8 matches the list column
@@ -196,7 +196,7 @@ Partial Public Class frmRKnot
             Next i
             ' In row 0 the first box that takes input is box 1.
             Cont2.Panel2.Controls(1).Select()
-            txtRang.Text = "0" '--- si = 0 colone sinon rang 
+            txtRang.Text = "0" '--- si = 0 colonne sinon rang
         Catch ex As System.Exception
             GestionErreur(ex)
         End Try
@@ -330,7 +330,7 @@ Partial Public Class frmRKnot
         With objControl
             .Name = Numcase.ToString
             .Size = New Size(Larg, 20)
-            .Location = New Point(xcb, 2)
+            .Location = New Point(xcb, ycb)
             ' Odd boxes are yellow with Tag 1 and take input; even boxes are red with Tag 0 and
             ' pass focus on when clicked.
             If Numcase Mod 2 Then

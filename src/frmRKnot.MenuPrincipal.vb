@@ -16,7 +16,7 @@ Partial Public Class frmRKnot
         Dim index As Integer = Cont2.Panel2.Controls.IndexOf(CType(sender, Control))
         Dim k As Integer
         Dim Champ As String = ""
-        Dim NumeroPoint As Integer
+        Dim NumeroRang As Integer
         Dim i As Integer
 
         Select Case e.KeyChar
@@ -43,18 +43,18 @@ Partial Public Class frmRKnot
                 e.Handled = True '--- sinon Mono tape le retour dans la case
                 ' txtRang must hold a valid row number, since it indexes both lstRowCol.Items and
                 ' SauvMatrice.
-                NumeroPoint = txtRang.Text
-                ZTC.SauvMatrice(NumeroPoint) = ""
+                NumeroRang = txtRang.Text
+                ZTC.SauvMatrice(NumeroRang) = ""
                 ' Lead - 1 cells are read; cell i is written to subitem i + 1 of the row.
                 For i = 0 To ZTC.Lead - 2
                     ' k alternates with both row and column, like a checkerboard: k = 1 gives a
                     ' red locked cell, k = 0 a pale editable one.
-                    k = (NumeroPoint + i) Mod 2
+                    k = (NumeroRang + i) Mod 2
                     Champ = Cont2.Panel2.Controls.Item(i).Text
-                    lstRowCol.Items(NumeroPoint).SubItems(i + 1).Text = Champ
+                    lstRowCol.Items(NumeroRang).SubItems(i + 1).Text = Champ
                     ' An empty cell is saved as " - ", so cells "1", "", "0" give "1 - 0".
                     If Champ = "" Then Champ = " - "
-                    ZTC.SauvMatrice(NumeroPoint) = ZTC.SauvMatrice(NumeroPoint) & Champ
+                    ZTC.SauvMatrice(NumeroRang) = ZTC.SauvMatrice(NumeroRang) & Champ
 
                     Cont2.Panel2.Controls.Item(i).Text = ""
                     ' couleur
@@ -63,11 +63,11 @@ Partial Public Class frmRKnot
                 Next
 
                 ' Trim only affects an empty first or last cell, as in " - 1" becoming "- 1".
-                ZTC.SauvMatrice(NumeroPoint) = ZTC.SauvMatrice(NumeroPoint).Trim
+                ZTC.SauvMatrice(NumeroRang) = ZTC.SauvMatrice(NumeroRang).Trim
                 'passage a la ligne ou la colonne suivante
-                NumeroPoint = (NumeroPoint + 1) Mod (ZTC.Bight * 2)
-                txtRang.Text = NumeroPoint
-                MaJtxtRowCol(NumeroPoint)
+                NumeroRang = (NumeroRang + 1) Mod (ZTC.Bight * 2)
+                txtRang.Text = NumeroRang
+                MaJtxtRowCol(NumeroRang)
 
                 ' selection du premier champs modifiable
                 If Cont2.Panel2.Controls.Item(0).Tag Then
@@ -159,7 +159,7 @@ Partial Public Class frmRKnot
             ' copied.
             Dim rect As Rectangle = New Rectangle(ZTC.x1, ZTC.y1, ZTC.x2, ZTC.y2)
             b = MyBitMap.Clone(rect, System.Drawing.Imaging.PixelFormat.DontCare)
-            Clipboard.SetDataObject(CObj(b))
+            Clipboard.SetDataObject(b)
         Catch ex As Exception
         End Try
 
@@ -216,11 +216,11 @@ Partial Public Class frmRKnot
         txtEdition.SelectionLength = 0
     End Sub
 
-    Private Sub OuvrirToolMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OuvrirToolStripButton.Click, OuvrirToolStripMenuItem.Click
+    Private Sub OuvrirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OuvrirToolStripButton.Click, OuvrirToolStripMenuItem.Click
 
         Dim NumFile As Integer
         Dim Erreur As Integer
-        Dim trame As Integer
+        Dim TagAppelant As Integer
         Dim infos() As String
 
         Dim Contenu As System.IO.FileInfo
@@ -228,9 +228,9 @@ Partial Public Class frmRKnot
 
         Dim TexteDuFichier() As String
 
-        Dim HP1 As Integer
-        Dim HP2 As Integer
-        Dim Key As Integer
+        Dim LeadFichier As Integer
+        Dim BightFichier As Integer
+        Dim TypeFichier As Integer
 
 
         RKnotOuvrir.InitialDirectory = Information.RepertoireTravail.Trim
@@ -267,25 +267,25 @@ Partial Public Class frmRKnot
             TexteDuFichier(0) = TexteDuFichier(0).Replace("  ", " ")
             infos = Split(TexteDuFichier(0), " ")
             If infos.Length = 3 Then
-                HP1 = Val(infos(0))
-                HP2 = Val(infos(1))
-                Key = Val(infos(2))
+                LeadFichier = Val(infos(0))
+                BightFichier = Val(infos(1))
+                TypeFichier = Val(infos(2))
 
                 ' Val yields 0 for non-numeric text, so a missing or unreadable lead or bight
                 ' rejects the file.
-                If (HP1 = 0 Or HP2 = 0) Then Erreur = 1
+                If (LeadFichier = 0 Or BightFichier = 0) Then Erreur = 1
             Else
                 Erreur = 1
             End If
 
             If Erreur = 0 Then
 
-                ' The caller's Tag is kept in trame while Tag holds the knot type, and it is
+                ' The caller's Tag is kept in TagAppelant while Tag holds the knot type, and it is
                 ' restored once the type is read, whether the file is accepted or not.
-                trame = sender.Tag
-                sender.Tag = Key
+                TagAppelant = sender.Tag
+                sender.Tag = TypeFichier
 
-                Select Case Key
+                Select Case TypeFichier
 
                     Case 0 'TYPE_RKNOT1
                         radRKnot1.Checked = True
@@ -306,8 +306,8 @@ Partial Public Class frmRKnot
                         radRKnot1_Click(sender, e)
                         ' Type 3 files carry Bight * 2 pattern lines after the header. Dashes are
                         ' held as "2" in CodeHP1 and shown as dashes.
-                        ReDim CodeHP1(HP2 * 2 - 1)
-                        ReDim ZTC.ColumnRang(HP1 - 1, HP2 * 2 - 1)
+                        ReDim CodeHP1(BightFichier * 2 - 1)
+                        ReDim ZTC.ColumnRang(LeadFichier - 1, BightFichier * 2 - 1)
                         Try
                             For i As Integer = 1 To CodeHP1.Length
                                 CodeHP1(i - 1) = TexteDuFichier(i).Replace("-", "2")
@@ -331,7 +331,7 @@ Partial Public Class frmRKnot
                             Next
                             ' Missing lines or a line too wide throw, and the file is then
                             ' rejected like a bad header.
-                            ZTC.Lead = HP1 : ZTC.Bight = HP2 : CalculTableDesC() : CalculRow()
+                            ZTC.Lead = LeadFichier : ZTC.Bight = BightFichier : CalculTableDesC() : CalculRow()
                             CalculTrame()
                             RedessineLeNoeud(1)
                         Catch ex As Exception
@@ -340,11 +340,11 @@ Partial Public Class frmRKnot
                     Case Else
                         Erreur = 1
                 End Select
-                sender.Tag = trame
+                sender.Tag = TagAppelant
                 If Erreur = 0 Then
-                    txtLead.Text = HP1
-                    txtBight.Text = HP2
-                    ZTC.TypeKnot = Key
+                    txtLead.Text = LeadFichier
+                    txtBight.Text = BightFichier
+                    ZTC.TypeKnot = TypeFichier
 
                     ' Tabs 4 and 5 need their views reset, because the knot on screen is now a
                     ' different one.
@@ -375,51 +375,51 @@ Partial Public Class frmRKnot
 
     Private Sub PoliceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PoliceToolStripMenuItem.Click
 
-        Dim Font As New System.Windows.Forms.FontDialog
+        Dim DialoguePolice As New System.Windows.Forms.FontDialog
         ' On any other tab the dialog opens on its default font, and a choice there changes no
         ' control.
         Select Case tabRKnot.SelectedIndex
 
             Case 1 ' Resultats
 
-                Font.Font = New Font(Information.FonttxtResultat.Trim, Information.Taille3, CType(Information.Style3, System.Drawing.FontStyle))
+                DialoguePolice.Font = New Font(Information.FonttxtResultat.Trim, Information.Taille3, CType(Information.Style3, System.Drawing.FontStyle))
 
-            Case 2 ' RNot Craphics
+            Case 2 ' RKnot Graphics
 
-                Font.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))
+                DialoguePolice.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))
 
             Case 3 ' Edition 
-                Font.Font = New Font(Information.FonttxtEdition.Trim, Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
+                DialoguePolice.Font = New Font(Information.FonttxtEdition.Trim, Information.Taille2, CType(Information.Style2, System.Drawing.FontStyle))
         End Select
 
         Try
 
-            If Font.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If DialoguePolice.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Select Case tabRKnot.SelectedIndex
 
                     Case 1 'Resultats
-                        txtResultat.Font = Font.Font
-                        Information.FonttxtResultat = Font.Font.Name
-                        Information.Taille3 = Font.Font.Size
-                        Information.Style3 = Font.Font.Style
+                        txtResultat.Font = DialoguePolice.Font
+                        Information.FonttxtResultat = DialoguePolice.Font.Name
+                        Information.Taille3 = DialoguePolice.Font.Size
+                        Information.Style3 = DialoguePolice.Font.Style
                         ' Every font change is saved at once through SerialSauve and followed by
                         ' Verif.
                         Licence.SerialSauve()
                         GestionThread.Verif(1, Information.Ctrl)
 
-                    Case 2 'RKnot Craphics
-                        lstResultat.Font = Font.Font
-                        Information.FontLstResultat = Font.Font.Name
-                        Information.Taille1 = Font.Font.Size
-                        Information.Style1 = Font.Font.Style
+                    Case 2 'RKnot Graphics
+                        lstResultat.Font = DialoguePolice.Font
+                        Information.FontLstResultat = DialoguePolice.Font.Name
+                        Information.Taille1 = DialoguePolice.Font.Size
+                        Information.Style1 = DialoguePolice.Font.Style
                         Licence.SerialSauve()
                         GestionThread.Verif(1, Information.Ctrl)
 
                     Case 3 'Edition
-                        txtEdition.Font = Font.Font
-                        Information.FonttxtEdition = Font.Font.Name
-                        Information.Taille2 = Font.Font.Size
-                        Information.Style2 = Font.Font.Style
+                        txtEdition.Font = DialoguePolice.Font
+                        Information.FonttxtEdition = DialoguePolice.Font.Name
+                        Information.Taille2 = DialoguePolice.Font.Size
+                        Information.Style2 = DialoguePolice.Font.Style
                         Licence.SerialSauve()
                         GestionThread.Verif(1, Information.Ctrl)
 
@@ -440,28 +440,28 @@ Partial Public Class frmRKnot
     Private Sub TailleFontToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TailleFontToolStripMenuItem.Click
 
         ' One font, starting from the list's saved font, is applied to all three views.
-        Dim Font As New System.Windows.Forms.FontDialog With {.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))}
+        Dim DialoguePolice As New System.Windows.Forms.FontDialog With {.Font = New Font(Information.FontLstResultat.Trim, Information.Taille1, CType(Information.Style1, System.Drawing.FontStyle))}
 
         Try
-            If Font.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If DialoguePolice.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 ' Resultats
-                txtResultat.Font = Font.Font
-                Information.FonttxtResultat = Font.Font.Name
-                Information.Taille3 = Font.Font.Size
-                Information.Style3 = Font.Font.Style
+                txtResultat.Font = DialoguePolice.Font
+                Information.FonttxtResultat = DialoguePolice.Font.Name
+                Information.Taille3 = DialoguePolice.Font.Size
+                Information.Style3 = DialoguePolice.Font.Style
 
-                'RKnot Craphics
-                lstResultat.Font = Font.Font
-                Information.FontLstResultat = Font.Font.Name
-                Information.Taille1 = Font.Font.Size
-                Information.Style1 = Font.Font.Style
+                'RKnot Graphics
+                lstResultat.Font = DialoguePolice.Font
+                Information.FontLstResultat = DialoguePolice.Font.Name
+                Information.Taille1 = DialoguePolice.Font.Size
+                Information.Style1 = DialoguePolice.Font.Style
 
                 'Edition
-                txtEdition.Font = Font.Font
-                Information.FonttxtEdition = Font.Font.Name
-                Information.Taille2 = Font.Font.Size
-                Information.Style2 = Font.Font.Style
+                txtEdition.Font = DialoguePolice.Font
+                Information.FonttxtEdition = DialoguePolice.Font.Name
+                Information.Taille2 = DialoguePolice.Font.Size
+                Information.Style2 = DialoguePolice.Font.Style
                 Licence.SerialSauve()
                 GestionThread.Verif(1, Information.Ctrl)
 
