@@ -511,6 +511,8 @@ Partial Public Class frmRKnot
             NouveauThread = New Thread(AddressOf DebutThreadRknotBuilder)
             NouveauThread.Name = "RKnotBuilder" + i.ToString
             NouveauThread.Start(i)
+            ' radRKnot1_Click, appelé ensuite au chargement, compare les deux valeurs : chacune est attendue
+            NouveauThread.Join()
         Next
 
     End Sub
